@@ -1,0 +1,92 @@
+Imports System.Windows.Forms.DataVisualization.Charting
+
+''' <summary>
+''' Fills the list from a report, filters it by the combobox text, and keeps the chart title for
+''' GetSummary.
+''' </summary>
+Friend NotInheritable Class ChartListSync
+    Implements IDisposable
+#Region "Feilds"
+    Private lvSort As ListViewController
+
+    Private cmbCluster As ComboBox
+    Private lvCluster As ListView
+    Private chrCluster As System.Windows.Forms.DataVisualization.Charting.Chart
+    Private fxTitle As String
+    Private disposedValue As Boolean ' To detect redundant calls
+#End Region
+
+#Region "Sub"
+
+    ''' <summary>
+    ''' Constructor.
+    ''' </summary>
+    ''' <param name="lv">The listview used to display a listing of items.</param>
+    ''' <param name="cmb">The combobox whose text selects the items to keep.</param>
+    ''' <param name="chr">The chart to draw on.</param>
+    Friend Sub New(ByVal lv As ListView, ByVal cmb As ComboBox, ByVal chr As System.Windows.Forms.DataVisualization.Charting.Chart)
+        ' The controller and lvCluster wrap the same ListView, so the rows ShowReport adds are the
+        ' rows the filter trims.
+        lvSort = New ListViewController(lv)
+        lvCluster = lv
+        cmbCluster = cmb
+        chrCluster = chr
+    End Sub
+
+
+    Friend Sub Refresh(ByVal report As Report, ByVal context As ChartContext)
+        Refresh(report)
+        Refresh(context)
+    End Sub
+
+    Private Sub Refresh(ByVal context As ChartContext)
+        ' The presenter is used here only to build the title, and the title is rebuilt on every
+        ' call.
+        Dim fx As ChartPresenter = New ChartPresenter(context, chrCluster, ChartKind.Kmeans)
+        fxTitle = StringResolver.GetString(520700786) & fx.GetTitle()
+    End Sub
+
+    ''' <summary>
+    ''' Returns Nothing until Refresh has run at least once.
+    ''' </summary>
+    Friend Function GetSummary() As String
+        Return fxTitle
+    End Function
+
+    ''' <summary>
+    ''' Lists the report's items and keeps only those whose third column matches the combobox text.
+    ''' </summary>
+    ''' <param name="report">Report containing the items to list.</param>
+    Private Sub Refresh(ByVal report As Report)
+        lvSort.ShowReport(report)
+        Dim lvi As ListViewItem
+        For Each lvi In lvCluster.Items
+            ' Each row needs at least three columns; only rows whose third column exactly matches
+            ' the combobox text stay.
+            If lvi.SubItems(2).Text <> cmbCluster.Text Then
+                lvCluster.Items.RemoveAt(lvi.Index)
+            End If
+        Next
+    End Sub
+
+#End Region
+
+#Region "IDisposable Support"
+
+    Protected Sub ReleaseResources(disposing As Boolean)
+        If Not Me.disposedValue Then
+        End If
+        ' Set on every call, so repeated calls leave the instance marked released.
+        Me.disposedValue = True
+    End Sub
+
+    ' This code added by Visual Basic to correctly implement the disposable pattern.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ' Do not change this code.  Put cleanup code in ReleaseResources(disposing As Boolean) above.
+        ReleaseResources(True)
+        GC.SuppressFinalize(Me)
+    End Sub
+
+#End Region
+
+End Class

@@ -1,0 +1,67 @@
+Imports System.Windows.Forms.DataVisualization.Charting
+
+''' <summary>
+''' This class fills a chart with one of the predefined chart layouts. It inherits from the class AmountBase.
+''' </summary>
+Friend Class ChartPresenter
+    Inherits AmountBase
+
+    Private ch As Chart
+
+    ''' <summary>
+    ''' Constructor
+    ''' </summary>
+    ''' <param name="oCalcSummary">The context from which the data is taken</param>
+    ''' <param name="oCh">The chart that is filled</param>
+    ''' <param name="enumSummaryType">The layout to apply</param>
+    Friend Sub New(ByVal oCalcSummary As ChartContext, ByRef oCh As Chart, ByVal enumSummaryType As ChartKind)
+        ' Stored before the layout call because both layout methods draw into this field.
+        ch = oCh
+
+        ' Any other ChartKind leaves the chart unchanged.
+        Select Case enumSummaryType
+            Case ChartKind.Productivity_Hours
+                ApplyPrimaryLayout(oCalcSummary)
+            Case ChartKind.Productivity_KnowHow
+                ApplySecondaryLayout(oCalcSummary)
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Applies the primary chart layout
+    ''' </summary>
+    ''' <param name="oCalcSummary">Context containing the summary information</param>
+    Friend Sub ApplyPrimaryLayout(ByVal oCalcSummary As ChartContext)
+        'Build a new basechart with his axisses, charttypes etc.
+        Dim chartBuilder As New ChartBuilder(oCalcSummary.SumTotalHours())
+
+        ' The lines below index Series(0), so the builder must have added at least one series.
+        chartBuilder.AddPieChart(ch)
+
+        ' Hide the series labels
+        ch.Series(0).LabelForeColor = Color.Transparent
+
+        ' Config the series
+        SetSeriesDefaultAppearance(oCalcSummary)
+
+    End Sub
+
+    ''' <summary>
+    ''' Applies the secondary chart layout; it differs from the primary one only in the builder
+    ''' call.
+    ''' </summary>
+    Friend Sub ApplySecondaryLayout(ByVal oCalcSummary As ChartContext)
+        'Build a new basechart with his axisses, charttypes etc.
+        Dim chartBuilder As New ChartBuilder(oCalcSummary.SumTotalHours())
+
+        chartBuilder.AddSecondaryChart(ch)
+
+        ' Hide the series labels
+        ch.Series(0).LabelForeColor = Color.Transparent
+
+        ' Config the series
+        SetSeriesDefaultAppearance(oCalcSummary)
+
+    End Sub
+
+End Class

@@ -1,0 +1,73 @@
+Imports Interfaces
+Imports Sdk
+Imports System.Windows.Forms.DataVisualization
+Imports System.Windows.Forms.DataVisualization.Charting
+
+
+''' <summary>
+''' Wraps a list of projects and fills the first series of a chart with their current task minutes.
+''' </summary>
+Friend NotInheritable Class ProjectChartBinder
+  Private _projects As List(Of IProject)
+  Friend Sub New(ByVal Projects As List(Of IProject))
+    _projects = Projects
+  End Sub
+
+  Friend Sub BindDurationChart(ByVal ProjectsChart As System.Windows.Forms.DataVisualization.Charting.Chart)
+    Dim iProjectCount As Integer = _projects.Count
+
+    Dim iIterator As Integer = 0
+    ' VB array bounds are upper indices, so each array has Count + 1 slots and the last one stays
+    ' Nothing or 0.
+    Dim sProjectNames(iProjectCount) As String
+    Dim dProjectTime(iProjectCount) As Double
+    Dim prTemp As Project
+
+    For Each iProject As IProject In _projects
+      ' An element that is not a Project throws InvalidCastException here.
+      prTemp = CType(iProject, Project)
+
+      ' A repeated name adds its minutes to the first slot with that name, but iIterator still
+      ' advances and leaves that slot Nothing with 0.
+      If sProjectNames.Contains(prTemp.Name) Then
+        dProjectTime(Array.IndexOf(sProjectNames, prTemp.Name)) += prTemp.CurrentTask.DurationInMinutes
+      Else
+        sProjectNames(iIterator) = prTemp.Name
+        dProjectTime(iIterator) = prTemp.CurrentTask.DurationInMinutes
+      End If
+
+      iIterator += 1
+
+    Next
+
+    ProjectsChart.Series(0).Points.DataBindXY(sProjectNames, New IEnumerable() {dProjectTime})
+    ProjectsChart.Series(0).YValueType = ChartValueType.DateTime
+    projectsChart.Series(0).IsVisibleInLegend = True
+    projectsChart.Series(0).IsValueShownAsLabel = True
+    ProjectsChart.ChartAreas(0).AxisY.LabelStyle.Format = "dd\.HH:mm"
+
+  End Sub
+  Friend Sub BindDescriptionChart(ByVal ProjectsChart As System.Windows.Forms.DataVisualization.Charting.Chart)
+    Dim iProjectCount As Integer = _projects.Count
+    Dim iIterator As Integer = 0
+    Dim sTaskDescriptions(iProjectCount) As String
+    Dim dProjectTime(iProjectCount) As Double
+
+    For Each iProject As Project In _projects
+      ' Long descriptions are cut to 20 characters plus an ellipsis: a 25-character text shows as
+      ' 21. Duplicates are not merged here.
+      If iProject.CurrentTask.Description.Length > 20 Then
+        sTaskDescriptions(iIterator) = iProject.CurrentTask.Description.Substring(0, 20) & "…"
+      Else
+        sTaskDescriptions(iIterator) = iProject.CurrentTask.Description
+      End If
+      dProjectTime(iIterator) = iProject.CurrentTask.DurationInMinutes
+      iIterator += 1
+
+    Next
+
+    ProjectsChart.Series(0).Points.DataBindXY(sTaskDescriptions, New IEnumerable() {dProjectTime})
+    ProjectsChart.Series(0).YValueType = ChartValueType.DateTime
+  End Sub
+
+End Class

@@ -1,0 +1,55 @@
+Friend Class ProjectExportForm
+    Dim Projects As ChartContext
+    Friend Sub New(ByVal projectsM As ChartContext)
+        ' This call is required by the designer.
+        InitializeComponent()
+        Me.Font = System.Drawing.SystemFonts.MessageBoxFont()
+
+        ' Add any initialization after the InitializeComponent() call.
+        Me.Projects = projectsM
+        Me.ProjectComboBox.Items.Clear()
+        Dim project As Project
+        For Each project In projectsM.getProjects()
+            ' Projects with the same name appear once, and the export picks projects by the
+            ' selected name.
+            If Not (Me.ProjectComboBox.Items.Contains(project.GetName())) Then
+                Me.ProjectComboBox.Items.Add(project.GetName())
+            End If
+        Next
+        If Me.ProjectComboBox.Items.Count > 0 Then
+            Me.ProjectComboBox.Text = Me.ProjectComboBox.Items.Item(0).ToString
+            ' Export stays disabled when there are no projects, so exporterMethod always has a
+            ' selected name.
+            Me.ExportButton.Enabled = True
+        Else
+            Me.ExportButton.Enabled = False
+        End If
+    End Sub
+    Private Sub exporterMethod(ByVal filePath As String)
+        Dim projectExtractor As New ItemFilter(Me.Projects, Me.ProjectComboBox.Text)
+        Dim extension As String = System.IO.Path.GetExtension(filePath)
+        ' The comparison is case-sensitive, so ".XLSX" or any other extension writes no file.
+        Select Case extension
+            Case ".xlsx"
+                Dim exporterDocXls As New PeriodLabel(ExportFormat.Xlsx)
+                projectExtractor.writeToFile(exporterDocXls, filePath)
+            Case ".xls"
+                Dim exporterDocOld As New PeriodLabel(ExportFormat.Xls)
+                projectExtractor.writeToFile(exporterDocOld, filePath)
+            Case ".csv"
+                Dim exporterCSV As New PeriodLabel(ExportFormat.Csv)
+                projectExtractor.writeToFile(exporterCSV, filePath)
+        End Select
+    End Sub
+
+    Private Sub ExportButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportButton.Click
+        Dim saveFile As New SaveFileDialog()
+        saveFile.Filter = "xlsx files (*.xlsx)|*.xlsx|xls files (*.xls)|*.xls|csv files (*.csv) |*.csv"
+        If (saveFile.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
+            exporterMethod(saveFile.FileName)
+        End If
+        ' The dialog closes after one attempt, whether it was saved or cancelled.
+        Me.Close()
+    End Sub
+
+End Class

@@ -1,0 +1,10 @@
+<Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+ Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+Friend Module SquirrelSettingsAccessor
+
+    Friend ReadOnly Property Settings() As My.MySettings
+        Get
+            Return My.MySettings.Default
+        End Get
+    End Property
+End Module
