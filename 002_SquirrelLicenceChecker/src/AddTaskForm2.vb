@@ -85,7 +85,7 @@ Friend Class AddTaskForm2
         Dim currentTaskType As Project
         currentTaskType = projectManager.FindProject(ProjectsBox.Text)
         ' Create the task item and add it to the selected project.
-        newTask = New TimeEntry(UsernameBox.Text, DescriptionBox.Text, currentTaskType, DateTime.Parse(Me.TaskDatePicker.Text).ToString("dd/MM/yyyy"), TimeSpan.Parse(Me.TaskDurationPicker.Text).ToString("HH:mm"))
+        newTask = New TimeEntry(UsernameBox.Text, DescriptionBox.Text, currentTaskType, Me.TaskDatePicker.Value.ToString(StringResolver.GetString(520704443)), TimeSpan.Parse(Me.TaskDurationPicker.Text).ToString(StringResolver.GetString(520704666)))
         selectedProject = currentTaskType
         selectedProject.SetOwner(newTask)
 

@@ -40,10 +40,10 @@ Friend NotInheritable Class ChartListSync
     End Sub
 
     Private Sub Refresh(ByVal context As ChartContext)
-        ' The presenter is used here only to build the title, and the title is rebuilt on every
-        ' call.
+        ' The presenter draws the context on the chart and gives the total for the title, which is
+        ' rebuilt on every call.
         Dim fx As ChartPresenter = New ChartPresenter(context, chrCluster, ChartKind.Kmeans)
-        fxTitle = StringResolver.GetString(520700786) & fx.GetTitle()
+        fxTitle = StringResolver.GetString(520700786) & fx.GetTotalHrs()
     End Sub
 
     ''' <summary>

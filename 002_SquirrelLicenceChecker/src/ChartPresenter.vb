@@ -33,16 +33,16 @@ Friend Class ChartPresenter
     ''' <param name="oCalcSummary">Context containing the summary information</param>
     Friend Sub ApplyPrimaryLayout(ByVal oCalcSummary As ChartContext)
         'Build a new basechart with his axisses, charttypes etc.
-        Dim chartBuilder As New ChartBuilder(oCalcSummary.SumTotalHours())
+        Dim chartBuilder As New ProjectChartBinder(oCalcSummary.AvailableProjects)
 
         ' The lines below index Series(0), so the builder must have added at least one series.
-        chartBuilder.AddPieChart(ch)
+        chartBuilder.BindDurationChart(ch)
 
         ' Hide the series labels
         ch.Series(0).LabelForeColor = Color.Transparent
 
         ' Config the series
-        SetSeriesDefaultAppearance(oCalcSummary)
+        mdblScoreAddValue(oCalcSummary)
 
     End Sub
 
@@ -52,15 +52,15 @@ Friend Class ChartPresenter
     ''' </summary>
     Friend Sub ApplySecondaryLayout(ByVal oCalcSummary As ChartContext)
         'Build a new basechart with his axisses, charttypes etc.
-        Dim chartBuilder As New ChartBuilder(oCalcSummary.SumTotalHours())
+        Dim chartBuilder As New ProjectChartBinder(oCalcSummary.AvailableProjects)
 
-        chartBuilder.AddSecondaryChart(ch)
+        chartBuilder.BindDescriptionChart(ch)
 
         ' Hide the series labels
         ch.Series(0).LabelForeColor = Color.Transparent
 
         ' Config the series
-        SetSeriesDefaultAppearance(oCalcSummary)
+        mdblScoreAddValue(oCalcSummary)
 
     End Sub
 

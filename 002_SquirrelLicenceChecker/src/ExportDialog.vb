@@ -30,21 +30,21 @@ Friend NotInheritable Class ExportDialog
     End Sub
 
     Private Sub Export(ByVal filePath As String)
-        Dim dataWorker As New ExportJob(projects, ComboBoxProjects.Text)
+        Dim dataWorker As New ItemFilter(projects, ComboBoxProjects.Text)
         Dim ext As String = IO.Path.GetExtension(filePath)
-        Dim filter As ExportFilefilter
+        Dim filter As PeriodLabel
         ' The export type comes only from the extension of the chosen path; any other extension
         ' writes nothing.
         Select Case ext
             Case ".xls"
-                filter = New ExportFilefilter(ExportType.Excel)
-                dataWorker.Export(filter, filePath)
+                filter = New PeriodLabel(ExportFormat.Xls)
+                dataWorker.writeToFile(filter, filePath)
             Case ".csv"
-                filter = New ExportFilefilter(ExportType.CSV)
-                dataWorker.Export(filter, filePath)
+                filter = New PeriodLabel(ExportFormat.Csv)
+                dataWorker.writeToFile(filter, filePath)
             Case ".xslx"
-                filter = New ExportFilefilter(ExportType.XML)
-                dataWorker.Export(filter, filePath)
+                filter = New PeriodLabel(ExportFormat.Xlsx)
+                dataWorker.writeToFile(filter, filePath)
         End Select
     End Sub
 

@@ -47,13 +47,13 @@ Friend NotInheritable Class PredefinedTask
 #End Region
 End Class
 
-Friend NotInheritable Class ProjectCollection
+Friend NotInheritable Class ChartContext
     Implements Interfaces.IExportableProjectCollection
 
     ''' <summary>
     ''' Returns the internal list itself, so changes made through it also change Count.
     ''' </summary>
-    Friend ReadOnly Property AvailableProjects As List(Of IProject)
+    Friend ReadOnly Property AvailableProjects As List(Of IProject) Implements Interfaces.IExportableProjectCollection.AvailableProjects
         Get
             Return _projects
         End Get

@@ -30,9 +30,22 @@ Friend NotInheritable Class ItemFilter
 
         Dim objProject As Project
 
-        For Each objProject In sProjects.Items
+        For Each objProject In sProjects.AvailableProjects
             If objProject.GetName() = sTitle Then mcolProjects.Add(objProject)
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Writes the kept projects in the label's format; other formats write nothing.
+    ''' </summary>
+    Friend Sub writeToFile(ByVal label As PeriodLabel, ByVal path As String)
+        Dim writer As New Report.ReportWriter()
+        Select Case label.GetPeriod()
+            Case ExportFormat.Xlsx, ExportFormat.Xls
+                writer.Write(path, mcolProjects)
+            Case ExportFormat.Csv
+                writer.WriteText(path, mcolProjects)
+        End Select
     End Sub
 
 End Class
@@ -72,7 +85,7 @@ Partial Friend NotInheritable Class DateFilter
 
         Dim objProject As Project
 
-        For Each objProject In pobjContext.Items
+        For Each objProject In pobjContext.AvailableProjects
             ' Dates are matched as text, so GetDateText must use this format. The "/" becomes the
             ' current culture's date separator, and the time of day is ignored.
             If objProject.GetOwner().GetDateText() = pdtDate.ToString("yyyy/MM/dd") Then

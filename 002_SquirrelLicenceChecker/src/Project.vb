@@ -1,6 +1,6 @@
 ''' <summary>Container for a project</summary>
 Friend NotInheritable Class Project
-    Implements ICloneable
+    Implements ICloneable, Interfaces.IProject
 
 #Region "Property Declarations"
 
@@ -86,11 +86,36 @@ Friend NotInheritable Class Project
     End Sub
 
     ''' <summary>Creates a copy</summary>
-    Public Function Clone() As Object Implements System.ICloneable.Clone
+    Public Function Clone() As Object Implements System.ICloneable.Clone, Interfaces.IProject.Clone
         ' The copy is shallow. Name, description, stamp and marked state are independent on the
         ' copy, but it shares the same TimeEntry and ProjectStore objects as the original.
         Return Me.MemberwiseClone
     End Function
+
+    Friend ReadOnly Property Name As String Implements Interfaces.IProject.Name
+        Get
+            Return GetName()
+        End Get
+    End Property
+
+    Friend ReadOnly Property Description As String Implements Interfaces.IProject.Description
+        Get
+            Return GetDescription()
+        End Get
+    End Property
+
+    Friend ReadOnly Property Created As String Implements Interfaces.IProject.Created
+        Get
+            Return GetCreatedAt()
+        End Get
+    End Property
+
+    ''' <summary>The owner is the project's current task</summary>
+    Friend ReadOnly Property CurrentTask As Interfaces.ITask Implements Interfaces.IProject.CurrentTask
+        Get
+            Return GetOwner()
+        End Get
+    End Property
 
 #End Region
 

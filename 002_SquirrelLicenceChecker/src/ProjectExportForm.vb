@@ -9,7 +9,7 @@ Friend Class ProjectExportForm
         Me.Projects = projectsM
         Me.ProjectComboBox.Items.Clear()
         Dim project As Project
-        For Each project In projectsM.getProjects()
+        For Each project In projectsM.AvailableProjects
             ' Projects with the same name appear once, and the export picks projects by the
             ' selected name.
             If Not (Me.ProjectComboBox.Items.Contains(project.GetName())) Then

@@ -1,9 +1,9 @@
 Imports Interfaces
 Imports Sdk
 
-Friend NotInheritable Class RegisterForm
+Partial Friend NotInheritable Class RegisterForm
   Private _parent As ISquirrel
-  Friend Sub New(ByVal info As AppInfo, ByVal parent As ISquirrel)
+  Friend Sub New(ByVal info As AppSettings2, ByVal parent As ISquirrel)
 
     ' Cet appel est requis par le concepteur.
     InitializeComponent()
@@ -13,7 +13,7 @@ Friend NotInheritable Class RegisterForm
     ' Stays disabled until TextChange sees all three boxes filled.
     RegisterButton.Enabled = False
     ' NameTextBox sits beside the "Email :" label, so it receives the stored email.
-    NameTextBox.Text = info.GetEmail()
+    NameTextBox.Text = info.GetNote()
     _parent = parent
   End Sub
 
@@ -29,23 +29,23 @@ Friend NotInheritable Class RegisterForm
   Private Sub ButtonOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegisterButton.Click
     Me.Cursor = Cursors.WaitCursor
 
-    Dim _dataBaseManipulator As New RegistrationService
-    Dim _tempMember As New RegistrationRequest(NameTextBox.Text, EmailTextBox.Text, CodeTextBox.Text)
-    Dim winRegister As SquirrelMessageBox
+    Dim _dataBaseManipulator As New RegistrationStore
+    Dim _tempMember As New LicenceValidator(NameTextBox.Text, EmailTextBox.Text, CodeTextBox.Text)
+    Dim winRegister As MessageDialog
 
     ' The title and the saved member change only when the online check returns True.
-    If _tempMember.SingleRegisterOperation Then
+    If _tempMember.IsLicensed Then
       _parent.SetTitleText("Squirrel™ - Enregistré")
       ' The argument order here differs from the request constructor's order.
-      _dataBaseManipulator.AddMember(CodeTextBox.Text, NameTextBox.Text, EmailTextBox.Text)
+      _dataBaseManipulator.SetOptionAdjust(CodeTextBox.Text, NameTextBox.Text, EmailTextBox.Text)
       Me.Cursor = Cursors.Default
       ' Setting DialogResult closes the modal dialog. Cancel below does the same after the
       ' message.
       DialogResult = Windows.Forms.DialogResult.OK
     Else
       Me.Cursor = Cursors.Default
-      winRegister = New SquirrelMessageBox("Erreur d'enregistrement", "SquirrelMessageBox", SquirrelMessageBoxButtons.OK)
-      winRegister.ToDisplay()
+      winRegister = New MessageDialog("Erreur d'enregistrement", "SquirrelMessageBox", MessageKind.CANCEL)
+      winRegister.ShowMessage()
       DialogResult = Windows.Forms.DialogResult.Cancel
     End If
 

@@ -58,7 +58,7 @@ Friend NotInheritable Class AppSettings2
                 Catch ex As Exception
                     'tell user the directory cant be created
                     Dim inst As New MessageDialog(StringResolver.GetString(520703737), ex.Message, MessageKind.TypeError)
-                    inst.showMsg()
+                    inst.ShowMessage()
 
                 End Try
             End If
@@ -91,7 +91,7 @@ Friend NotInheritable Class AppSettings2
         Catch ex As Exception
             'cant open file for write
             Dim inst As New MessageDialog(StringResolver.GetString(520712343), ex.Message, MessageKind.TypeError)
-            inst.showMsg()
+            inst.ShowMessage()
 
         End Try
     End Sub
@@ -154,7 +154,7 @@ Friend NotInheritable Class AppSettings2
             Catch ex As Exception
                 'cant open file
                 Dim inst As New MessageDialog(StringResolver.GetString(520713063), ex.Message, MessageKind.TypeError)
-                inst.showMsg()
+                inst.ShowMessage()
 
             End Try
 
@@ -301,6 +301,7 @@ End Class
 ''' One timed task. Elapsed time grows in 5-minute steps, one step per 300000 ms tick.
 ''' </summary>
 Friend NotInheritable Class TimeEntry
+    Implements Interfaces.ITask
     Private pProgName As String
     Private pFilePath As String
     Private pTimeStart As Date
@@ -380,6 +381,31 @@ Friend NotInheritable Class TimeEntry
     Friend Function GetMinutes() As Double
         Return pElapsed
     End Function
+
+    ''' <summary>
+    ''' The start day as DateFilter matches it.
+    ''' </summary>
+    Friend Function GetDateText() As String
+        Return pTimeStart.ToString("yyyy/MM/dd")
+    End Function
+
+    Friend ReadOnly Property TaskDate As String Implements Interfaces.ITask.TaskDate
+        Get
+            Return GetStartDate()
+        End Get
+    End Property
+
+    Friend ReadOnly Property Description As String Implements Interfaces.ITask.Description
+        Get
+            Return GetTask()
+        End Get
+    End Property
+
+    Friend ReadOnly Property DurationInMinutes As Double Implements Interfaces.ITask.DurationInMinutes
+        Get
+            Return GetMinutes()
+        End Get
+    End Property
 
     Friend Sub SetStart(ByVal aDate As String)
         pTimeStart = Date.Parse(aDate)
@@ -538,6 +564,75 @@ Friend NotInheritable Class Report
         Public Sub New()
         End Sub
 
+        ''' <summary>
+        ''' Writes one row per entry to an Excel file: the old format for a name ending in .xls,
+        ''' the new one for any other.
+        ''' </summary>
+        Friend Sub Write(ByVal aFile As String, ByVal aChart As ChartContext)
+            Write(aFile, aChart, Nothing)
+        End Sub
+
+        ''' <summary>
+        ''' As above, with the image placed beside the rows when one is given.
+        ''' </summary>
+        Friend Sub Write(ByVal aFile As String, ByVal aChart As ChartContext, ByVal aImage As Image)
+            Dim book As NPOI.SS.UserModel.IWorkbook
+            If aFile.EndsWith(".xls") Then
+                book = New NPOI.HSSF.UserModel.HSSFWorkbook()
+            Else
+                book = New NPOI.XSSF.UserModel.XSSFWorkbook()
+            End If
+            Dim sheet As NPOI.SS.UserModel.ISheet = book.CreateSheet()
+            Dim rows As List(Of String()) = GetRows(aChart)
+            For i As Integer = 0 To rows.Count - 1
+                Dim row As NPOI.SS.UserModel.IRow = sheet.CreateRow(i)
+                For j As Integer = 0 To rows(i).Length - 1
+                    row.CreateCell(j).SetCellValue(rows(i)(j))
+                Next
+            Next
+            If aImage IsNot Nothing Then
+                Dim png As New MemoryStream()
+                aImage.Save(png, Imaging.ImageFormat.Png)
+                Dim picture As Integer = book.AddPicture(png.ToArray(), NPOI.SS.UserModel.PictureType.PNG)
+                Dim anchor As NPOI.SS.UserModel.IClientAnchor = book.GetCreationHelper().CreateClientAnchor()
+                anchor.Col1 = 6
+                sheet.CreateDrawingPatriarch().CreatePicture(anchor, picture).Resize()
+            End If
+            Using stream As New FileStream(aFile, FileMode.Create)
+                book.Write(stream)
+            End Using
+        End Sub
+
+        ''' <summary>
+        ''' Writes one row per entry to a CSV file, each field in quotes.
+        ''' </summary>
+        Friend Sub WriteText(ByVal aFile As String, ByVal aChart As ChartContext)
+            Using writer As New StreamWriter(aFile)
+                For Each cols As String() In GetRows(aChart)
+                    writer.WriteLine(String.Join(",", cols.Select(Function(c) """" & c.Replace("""", """""") & """")))
+                Next
+            End Using
+        End Sub
+
+        ''' <summary>
+        ''' Saves the report's unmarked entries into the store under the report's date.
+        ''' </summary>
+        Friend Sub Write(ByVal aStore As ProjectStore)
+            aStore.SaveTimeSheet(pReport)
+        End Sub
+
+        ''' <summary>
+        ''' Date, user, project, duration and task of each entry.
+        ''' </summary>
+        Private Shared Function GetRows(ByVal aChart As ChartContext) As List(Of String())
+            Dim rows As New List(Of String())
+            Dim entry As Project
+            For Each entry In aChart.AvailableProjects
+                rows.Add(New String() {entry.GetOwner().GetStartDate(), entry.GetOwner().GetProject(), entry.GetName(), entry.GetOwner().GetDurationText(), entry.GetOwner().GetTask()})
+            Next
+            Return rows
+        End Function
+
         Friend NotInheritable Class ReportStreamWriter
             Private pWriter As StreamWriter
 
@@ -564,7 +659,7 @@ Friend NotInheritable Class DateCollector
         Dim dates As New List(Of String)
         Dim startDay As Date
         Dim entry As Project
-        For Each entry In pChart.GetProjects()
+        For Each entry In pChart.AvailableProjects
             startDay = Date.Parse(entry.GetOwner().GetStartDate())
             If Not dates.Contains(startDay.ToString(StringResolver.GetString(520704443))) Then
                 dates.Add(startDay.ToString(StringResolver.GetString(520704443)))

@@ -60,11 +60,11 @@ Friend Class TaskEditForm
     End Function
 
     Friend Function DateValue() As String
-        Return duration
+        Return mydate
     End Function
 
     Friend Function DurationValue() As String
-        Return mydate
+        Return duration
     End Function
 
     Friend Function ProjectValue() As String

@@ -107,7 +107,7 @@ Friend Class TimesheetPickerForm
             ' The owner is replaced before Clone so the merged copy is taken after the change.
             v_step.SetOwner(alldata)
 
-            newdtRows.Merge(CType(v_step.Clone(), Project))
+            newdtRows.Add(CType(v_step.Clone(), Project))
         Next
         Dim chartmanager As New ChartPresenter(newdtRows, ChartTimeSpent, ChartKind.eChartTypePie)
 

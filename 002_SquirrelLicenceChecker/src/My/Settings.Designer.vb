@@ -12,6 +12,42 @@ Namespace My
         Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings()),MySettings)
         
 #Region "Globale Einstellungen"
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property RegistrationCode() As String
+            Get
+                Return CType(Me("RegistrationCode"),String)
+            End Get
+            Set
+                Me("RegistrationCode") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property RegistrationName() As String
+            Get
+                Return CType(Me("RegistrationName"),String)
+            End Get
+            Set
+                Me("RegistrationName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property RegistrationEmail() As String
+            Get
+                Return CType(Me("RegistrationEmail"),String)
+            End Get
+            Set
+                Me("RegistrationEmail") = value
+            End Set
+        End Property
             
 #End Region
         

@@ -1,0 +1,242 @@
+' A plain renderer stand-in for the .NET Framework chart control, written because Mono's throws
+' NotImplementedException at ChartAreas.Add. This is its drawing, flat and plain: a Pie series as
+' slices, Column and Bar series as bars, each with its labels, and a legend when one was added.
+' Points whose value is not above zero are not drawn.
+Imports System.Collections.Generic
+Imports System.Drawing
+Imports System.Drawing.Drawing2D
+Imports System.Drawing.Text
+
+Namespace System.Windows.Forms.DataVisualization.Charting
+
+    Friend NotInheritable Class ChartPainter
+
+        Private Shared ReadOnly Pastel() As Color = {
+            Color.SkyBlue, Color.LimeGreen, Color.MediumOrchid, Color.LightCoral, Color.SteelBlue,
+            Color.YellowGreen, Color.Turquoise, Color.HotPink, Color.Khaki, Color.Tan,
+            Color.DarkSeaGreen, Color.CornflowerBlue, Color.Plum, Color.CadetBlue, Color.PeachPuff,
+            Color.LightSalmon}
+
+        Private Const Margin As Integer = 6
+
+        Private Sub New()
+        End Sub
+
+        ''' <summary>Draws the chart into bounds: the legend on the right, the series in the rest.</summary>
+        Friend Shared Sub Paint(ByVal chart As Chart, ByVal g As Graphics, ByVal bounds As Rectangle)
+            If chart.ChartAreas.Items.Count = 0 OrElse bounds.Width < 4 * Margin OrElse bounds.Height < 4 * Margin Then Return
+            If (chart.AntiAliasing And AntiAliasingStyles.Graphics) <> 0 Then g.SmoothingMode = SmoothingMode.AntiAlias
+            If (chart.AntiAliasing And AntiAliasingStyles.Text) <> 0 Then g.TextRenderingHint = TextRenderingHint.AntiAlias
+
+            Dim plot As Rectangle = Rectangle.Inflate(bounds, -Margin, -Margin)
+            If chart.Legends.Items.Count > 0 Then plot = PaintLegend(chart, g, plot)
+
+            Dim area As ChartArea = chart.ChartAreas(0)
+            If area.BackColor.A > 0 Then
+                Using brush As New SolidBrush(area.BackColor)
+                    g.FillRectangle(brush, plot)
+                End Using
+            End If
+
+            ' One area shows one pie, or else every series as bars.
+            For Each s As Series In chart.Series.Items
+                If s.ChartType = SeriesChartType.Pie Then
+                    PaintPie(s, g, plot)
+                    Return
+                End If
+            Next
+            If chart.Series.Items.Count > 0 Then PaintBars(chart.Series.Items, g, plot)
+        End Sub
+
+        ''' <summary>The colour of point index of series number seriesIndex.</summary>
+        Private Shared Function ColorOf(ByVal s As Series, ByVal seriesIndex As Integer, ByVal index As Integer) As Color
+            If s.ChartType = SeriesChartType.Pie OrElse s.Palette <> ChartColorPalette.None Then
+                Return Pastel(index Mod Pastel.Length)
+            End If
+            Return Pastel(seriesIndex Mod Pastel.Length)
+        End Function
+
+        ''' <summary>Draws the first legend's entries at the right of plot and gives back what is left of it.</summary>
+        Private Shared Function PaintLegend(ByVal chart As Chart, ByVal g As Graphics, ByVal plot As Rectangle) As Rectangle
+            Dim legend As Legend = chart.Legends(0)
+            Dim texts As New List(Of String)
+            Dim colors As New List(Of Color)
+            For n As Integer = 0 To chart.Series.Items.Count - 1
+                Dim s As Series = chart.Series(n)
+                If Not s.IsVisibleInLegend Then Continue For
+                If s.ChartType = SeriesChartType.Pie Then
+                    For i As Integer = 0 To s.Points.Items.Count - 1
+                        If s.Points.Items(i).Value <= 0 Then Continue For
+                        texts.Add(s.Points.Items(i).Label)
+                        colors.Add(ColorOf(s, n, i))
+                    Next
+                Else
+                    texts.Add(s.Name)
+                    colors.Add(ColorOf(s, n, 0))
+                End If
+            Next
+            If texts.Count = 0 Then Return plot
+
+            Dim font As Font = legend.Font
+            Dim lineHeight As Integer = font.Height + 2
+            Dim textWidth As Single = 0
+            For Each t As String In texts
+                textWidth = Math.Max(textWidth, g.MeasureString(t, font).Width)
+            Next
+            Dim width As Integer = Math.Min(CInt(Math.Ceiling(textWidth)) + lineHeight + 8, plot.Width \ 2)
+            Dim height As Integer = Math.Min(texts.Count * lineHeight + 4, plot.Height)
+            Dim box As New Rectangle(plot.Right - width, plot.Top + (plot.Height - height) \ 2, width, height)
+            If legend.BackColor.A > 0 Then
+                Using brush As New SolidBrush(legend.BackColor)
+                    g.FillRectangle(brush, box)
+                End Using
+            End If
+
+            Dim y As Integer = box.Top + 2
+            For i As Integer = 0 To texts.Count - 1
+                If y + lineHeight > box.Bottom + 1 Then Exit For
+                Using brush As New SolidBrush(colors(i))
+                    g.FillRectangle(brush, box.Left + 2, y + 2, lineHeight - 6, lineHeight - 6)
+                End Using
+                Dim textBox As New RectangleF(box.Left + lineHeight, y, box.Right - box.Left - lineHeight, lineHeight)
+                g.DrawString(texts(i), font, Brushes.Black, textBox)
+                y += lineHeight
+            Next
+            Return New Rectangle(plot.Left, plot.Top, Math.Max(1, box.Left - plot.Left - Margin), plot.Height)
+        End Function
+
+        ''' <summary>Slices from twelve o'clock, clockwise; the label (X text, then the value) sits in each slice.</summary>
+        Private Shared Sub PaintPie(ByVal s As Series, ByVal g As Graphics, ByVal plot As Rectangle)
+            Dim total As Double = 0
+            For Each p As DataPoint In s.Points.Items
+                If p.Value > 0 Then total += p.Value
+            Next
+            If total <= 0 Then Return
+
+            Dim diameter As Integer = Math.Min(plot.Width, plot.Height)
+            Dim pie As New Rectangle(plot.Left + (plot.Width - diameter) \ 2, plot.Top + (plot.Height - diameter) \ 2, diameter, diameter)
+            Dim angle As Single = -90
+            Dim labels As New List(Of KeyValuePair(Of PointF, String))
+            For i As Integer = 0 To s.Points.Items.Count - 1
+                Dim p As DataPoint = s.Points.Items(i)
+                If p.Value <= 0 Then Continue For
+                Dim sweep As Single = CSng(360 * p.Value / total)
+                Using brush As New SolidBrush(ColorOf(s, 0, i))
+                    g.FillPie(brush, pie, angle, sweep)
+                End Using
+                g.DrawPie(Pens.White, pie, angle, sweep)
+                Dim middle As Double = (angle + sweep / 2) * Math.PI / 180
+                Dim at As New PointF(CSng(pie.Left + diameter / 2 + Math.Cos(middle) * diameter * 0.3),
+                                     CSng(pie.Top + diameter / 2 + Math.Sin(middle) * diameter * 0.3))
+                labels.Add(New KeyValuePair(Of PointF, String)(at, LabelOf(s, p)))
+                angle += sweep
+            Next
+
+            If s.LabelForeColor.A = 0 Then Return
+            Using brush As New SolidBrush(s.LabelForeColor), centred As New StringFormat()
+                centred.Alignment = StringAlignment.Center
+                centred.LineAlignment = StringAlignment.Center
+                For Each label As KeyValuePair(Of PointF, String) In labels
+                    g.DrawString(label.Value, s.Font, brush, label.Key, centred)
+                Next
+            End Using
+        End Sub
+
+        Private Shared Function LabelOf(ByVal s As Series, ByVal p As DataPoint) As String
+            If Not s.IsValueShownAsLabel Then Return p.Label
+            If p.Label.Length = 0 Then Return s.FormatValue(p.Value)
+            Return p.Label & Environment.NewLine & s.FormatValue(p.Value)
+        End Function
+
+        ''' <summary>
+        ''' Columns (or, when the first series is a Bar series, horizontal bars) side by side per X
+        ''' value, the X text under (or beside) them, the value at their end when shown as label.
+        ''' </summary>
+        Private Shared Sub PaintBars(ByVal series As List(Of Series), ByVal g As Graphics, ByVal plot As Rectangle)
+            Dim horizontal As Boolean = series(0).ChartType = SeriesChartType.Bar
+            Dim slots As New List(Of Integer)
+            Dim names As New List(Of String)
+            Dim maximum As Double = 0
+            Dim count As Integer = 0
+            For Each s As Series In series
+                count = Math.Max(count, s.Points.Items.Count)
+            Next
+            For i As Integer = 0 To count - 1
+                For Each s As Series In series
+                    If i < s.Points.Items.Count AndAlso s.Points.Items(i).Value > 0 Then
+                        maximum = Math.Max(maximum, s.Points.Items(i).Value)
+                        If Not slots.Contains(i) Then
+                            slots.Add(i)
+                            names.Add(s.Points.Items(i).Label)
+                        End If
+                    End If
+                Next
+            Next
+            If slots.Count = 0 Then Return
+
+            Dim font As Font = series(0).Font
+            Dim textHeight As Integer = font.Height + 2
+            Dim nameSize As Integer = textHeight
+            Dim valueSize As Integer = textHeight
+            If horizontal Then
+                nameSize = 0
+                For Each name As String In names
+                    nameSize = Math.Max(nameSize, CInt(g.MeasureString(name, font).Width) + 4)
+                Next
+                nameSize = Math.Min(nameSize, plot.Width \ 3)
+                valueSize = CInt(g.MeasureString(series(0).FormatValue(maximum), font).Width) + 4
+            End If
+            Dim area As Rectangle
+            If horizontal Then
+                area = New Rectangle(plot.Left + nameSize, plot.Top, Math.Max(1, plot.Width - nameSize - valueSize), plot.Height)
+            Else
+                area = New Rectangle(plot.Left, plot.Top + valueSize, plot.Width, Math.Max(1, plot.Height - valueSize - nameSize))
+            End If
+
+            Dim slotSize As Single = CSng(If(horizontal, area.Height, area.Width) / slots.Count)
+            Dim barSize As Single = slotSize * 0.7F / series.Count
+            Using centred As New StringFormat()
+                centred.Alignment = If(horizontal, StringAlignment.Far, StringAlignment.Center)
+                centred.LineAlignment = StringAlignment.Center
+                centred.Trimming = StringTrimming.EllipsisCharacter
+                For k As Integer = 0 To slots.Count - 1
+                    Dim start As Single = If(horizontal, area.Top, area.Left) + k * slotSize
+                    Dim nameBox As RectangleF = If(horizontal,
+                        New RectangleF(plot.Left, start, nameSize - 4, slotSize),
+                        New RectangleF(start, area.Bottom + 2, slotSize, textHeight))
+                    g.DrawString(names(k), font, Brushes.Black, nameBox, centred)
+                    For n As Integer = 0 To series.Count - 1
+                        Dim s As Series = series(n)
+                        Dim i As Integer = slots(k)
+                        If i >= s.Points.Items.Count OrElse s.Points.Items(i).Value <= 0 Then Continue For
+                        Dim p As DataPoint = s.Points.Items(i)
+                        Dim length As Single = CSng(p.Value / maximum * If(horizontal, area.Width, area.Height))
+                        Dim offset As Single = start + slotSize * 0.15F + n * barSize
+                        Dim bar As RectangleF = If(horizontal,
+                            New RectangleF(area.Left, offset, length, barSize),
+                            New RectangleF(offset, area.Bottom - length, barSize, length))
+                        Using brush As New SolidBrush(ColorOf(s, n, i))
+                            g.FillRectangle(brush, bar)
+                        End Using
+                        If s.IsValueShownAsLabel AndAlso s.LabelForeColor.A > 0 Then
+                            Using brush As New SolidBrush(s.LabelForeColor), near As New StringFormat()
+                                near.Alignment = If(horizontal, StringAlignment.Near, StringAlignment.Center)
+                                near.LineAlignment = If(horizontal, StringAlignment.Center, StringAlignment.Far)
+                                Dim at As PointF = If(horizontal, New PointF(bar.Right + 2, bar.Top + bar.Height / 2),
+                                                      New PointF(bar.Left + bar.Width / 2, bar.Top - 1))
+                                g.DrawString(s.FormatValue(p.Value), s.Font, brush, at, near)
+                            End Using
+                        End If
+                    Next
+                Next
+            End Using
+            If horizontal Then
+                g.DrawLine(Pens.Gray, area.Left, area.Top, area.Left, area.Bottom)
+            Else
+                g.DrawLine(Pens.Gray, area.Left, area.Bottom, area.Right, area.Bottom)
+            End If
+        End Sub
+
+    End Class
+
+End Namespace
