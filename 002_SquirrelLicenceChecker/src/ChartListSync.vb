@@ -60,7 +60,7 @@ Friend NotInheritable Class ChartListSync
     Private Sub Refresh(ByVal report As Report)
         lvSort.ShowReport(report)
         Dim lvi As ListViewItem
-        For Each lvi In lvCluster.Items
+        For Each lvi In lvCluster.Items.Cast(Of ListViewItem)().ToList()
             ' Each row needs at least three columns; only rows whose third column exactly matches
             ' the combobox text stay.
             If lvi.SubItems(2).Text <> cmbCluster.Text Then

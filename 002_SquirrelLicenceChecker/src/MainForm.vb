@@ -154,7 +154,8 @@ Friend Class MainForm
     Private Sub StartButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartButton.Click
         Dim dialog As New AddEntryForm(ProjectSelection.Text, pStore, pSettings)
         If dialog.ShowDialog(Me) = DialogResult.OK Then
-            Dim project As Project = pRegistry.FindProject(ProjectSelection.Text)
+            ' The registry's own project, so that Project info shows its current task.
+            Dim project As Project = pRegistry.GetProjects()(ProjectSelection.Text)
             pEntry = New TimeEntry(dialog.GetUsername(), dialog.GetDescription(), project)
             project.SetOwner(pEntry)
             pEntry.ToggleTimer()

@@ -17,8 +17,8 @@ Friend Class TaskEditForm
         Me.ComboBoxProjects.Text = ti.GetClient().GetName()
         Me.TextBoxUsername.Text = ti.GetProject()
         Me.TextBoxDescription.Text = ti.GetTask()
-        Me.TaskDuration.Text = ti.GetDurationText()
-        Me.TaskDateControl.Text = ti.GetStartDate()
+        Me.TaskDuration.Value = Date.Parse(ti.GetDurationText())
+        Me.TaskDateControl.Value = Date.Parse(ti.GetStartDate())
     End Sub
 
 
