@@ -32,21 +32,14 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Invalidate()
         End Sub
 
-        ''' <summary>Writes the chart as drawn on screen, at the chart's size, on white where it is transparent.</summary>
+        ''' <summary>Writes the chart as drawn on screen, as a PNG at the chart's size, on white where it is transparent.</summary>
         Public Sub SaveImage(ByVal imageStream As Stream, ByVal format As ChartImageFormat)
             Using picture As New Bitmap(Math.Max(1, Width), Math.Max(1, Height))
                 Using g As Graphics = Graphics.FromImage(picture)
                     g.Clear(If(BackColor.A = 255, BackColor, Color.White))
                     ChartPainter.Paint(Me, g, New Rectangle(0, 0, picture.Width, picture.Height))
                 End Using
-                Select Case format
-                    Case ChartImageFormat.Jpeg
-                        picture.Save(imageStream, ImageFormat.Jpeg)
-                    Case ChartImageFormat.Bmp
-                        picture.Save(imageStream, ImageFormat.Bmp)
-                    Case Else
-                        picture.Save(imageStream, ImageFormat.Png)
-                End Select
+                picture.Save(imageStream, ImageFormat.Png)
             End Using
         End Sub
 

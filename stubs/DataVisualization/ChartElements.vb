@@ -23,7 +23,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Enum
 
     Public Enum SeriesChartType
-        Bar = 7
         Column = 10
         Pie = 17
     End Enum
@@ -45,9 +44,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Enum
 
     Public Enum ChartImageFormat
-        Jpeg = 0
         Png = 1
-        Bmp = 2
     End Enum
 
     ''' <summary>The chart's areas, legends or series, in the order they were added.</summary>
@@ -159,11 +156,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 Return Items.Count
             End Get
         End Property
-
-        Public Sub Clear()
-            Items.Clear()
-            Changed()
-        End Sub
 
         ''' <summary>
         ''' Replaces the points with one per X value; only the first Y list is used. A Nothing X

@@ -1,8 +1,9 @@
 ' A plain renderer stand-in for the .NET Framework chart control, written because Mono's throws
 ' NotImplementedException at ChartAreas.Add. This is its drawing, flat and plain: a Pie series as
-' slices, Column and Bar series as bars, each with its labels, and a legend when one was added.
+' slices, a Column series as columns, each with its labels, and a legend when one was added.
 ' Points whose value is not above zero are not drawn.
 Imports System.Collections.Generic
+Imports System.Linq
 Imports System.Drawing
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Text
@@ -38,22 +39,21 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 End Using
             End If
 
-            ' One area shows one pie, or else every series as bars.
-            For Each s As Series In chart.Series.Items
-                If s.ChartType = SeriesChartType.Pie Then
-                    PaintPie(s, g, plot)
-                    Return
-                End If
-            Next
-            If chart.Series.Items.Count > 0 Then PaintBars(chart.Series.Items, g, plot)
+            ' The program's charts have one series: a pie, or columns.
+            If chart.Series.Items.Count = 0 Then Return
+            If chart.Series(0).ChartType = SeriesChartType.Pie Then
+                PaintPie(chart.Series(0), g, plot)
+            Else
+                PaintColumns(chart.Series(0), g, plot)
+            End If
         End Sub
 
-        ''' <summary>The colour of point index of series number seriesIndex.</summary>
-        Private Shared Function ColorOf(ByVal s As Series, ByVal seriesIndex As Integer, ByVal index As Integer) As Color
+        ''' <summary>The colour of point index: one per point for a pie or a palette, else one for all.</summary>
+        Private Shared Function ColorOf(ByVal s As Series, ByVal index As Integer) As Color
             If s.ChartType = SeriesChartType.Pie OrElse s.Palette <> ChartColorPalette.None Then
                 Return Pastel(index Mod Pastel.Length)
             End If
-            Return Pastel(seriesIndex Mod Pastel.Length)
+            Return Pastel(0)
         End Function
 
         ''' <summary>Draws the first legend's entries at the right of plot and gives back what is left of it.</summary>
@@ -68,11 +68,11 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                     For i As Integer = 0 To s.Points.Items.Count - 1
                         If s.Points.Items(i).Value <= 0 Then Continue For
                         texts.Add(s.Points.Items(i).Label)
-                        colors.Add(ColorOf(s, n, i))
+                        colors.Add(ColorOf(s, i))
                     Next
                 Else
                     texts.Add(s.Name)
-                    colors.Add(ColorOf(s, n, 0))
+                    colors.Add(ColorOf(s, 0))
                 End If
             Next
             If texts.Count = 0 Then Return plot
@@ -121,7 +121,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 Dim p As DataPoint = s.Points.Items(i)
                 If p.Value <= 0 Then Continue For
                 Dim sweep As Single = CSng(360 * p.Value / total)
-                Using brush As New SolidBrush(ColorOf(s, 0, i))
+                Using brush As New SolidBrush(ColorOf(s, i))
                     g.FillPie(brush, pie, angle, sweep)
                 End Using
                 g.DrawPie(Pens.White, pie, angle, sweep)
@@ -149,92 +149,38 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         End Function
 
         ''' <summary>
-        ''' Columns (or, when the first series is a Bar series, horizontal bars) side by side per X
-        ''' value, the X text under (or beside) them, the value at their end when shown as label.
+        ''' One column per point, side by side, the X text under it and the value above it when
+        ''' shown as label.
         ''' </summary>
-        Private Shared Sub PaintBars(ByVal series As List(Of Series), ByVal g As Graphics, ByVal plot As Rectangle)
-            Dim horizontal As Boolean = series(0).ChartType = SeriesChartType.Bar
-            Dim slots As New List(Of Integer)
-            Dim names As New List(Of String)
-            Dim maximum As Double = 0
-            Dim count As Integer = 0
-            For Each s As Series In series
-                count = Math.Max(count, s.Points.Items.Count)
-            Next
-            For i As Integer = 0 To count - 1
-                For Each s As Series In series
-                    If i < s.Points.Items.Count AndAlso s.Points.Items(i).Value > 0 Then
-                        maximum = Math.Max(maximum, s.Points.Items(i).Value)
-                        If Not slots.Contains(i) Then
-                            slots.Add(i)
-                            names.Add(s.Points.Items(i).Label)
-                        End If
-                    End If
-                Next
-            Next
-            If slots.Count = 0 Then Return
+        Private Shared Sub PaintColumns(ByVal s As Series, ByVal g As Graphics, ByVal plot As Rectangle)
+            Dim points As List(Of DataPoint) = s.Points.Items.FindAll(Function(p) p.Value > 0)
+            If points.Count = 0 Then Return
+            Dim maximum As Double = points.Max(Function(p) p.Value)
 
-            Dim font As Font = series(0).Font
-            Dim textHeight As Integer = font.Height + 2
-            Dim nameSize As Integer = textHeight
-            Dim valueSize As Integer = textHeight
-            If horizontal Then
-                nameSize = 0
-                For Each name As String In names
-                    nameSize = Math.Max(nameSize, CInt(g.MeasureString(name, font).Width) + 4)
-                Next
-                nameSize = Math.Min(nameSize, plot.Width \ 3)
-                valueSize = CInt(g.MeasureString(series(0).FormatValue(maximum), font).Width) + 4
-            End If
-            Dim area As Rectangle
-            If horizontal Then
-                area = New Rectangle(plot.Left + nameSize, plot.Top, Math.Max(1, plot.Width - nameSize - valueSize), plot.Height)
-            Else
-                area = New Rectangle(plot.Left, plot.Top + valueSize, plot.Width, Math.Max(1, plot.Height - valueSize - nameSize))
-            End If
-
-            Dim slotSize As Single = CSng(If(horizontal, area.Height, area.Width) / slots.Count)
-            Dim barSize As Single = slotSize * 0.7F / series.Count
-            Using centred As New StringFormat()
-                centred.Alignment = If(horizontal, StringAlignment.Far, StringAlignment.Center)
+            Dim textHeight As Integer = s.Font.Height + 2
+            Dim area As New Rectangle(plot.Left, plot.Top + textHeight, plot.Width, Math.Max(1, plot.Height - 2 * textHeight))
+            Dim slotSize As Single = CSng(area.Width / points.Count)
+            Using centred As New StringFormat(), above As New StringFormat(), labelBrush As New SolidBrush(s.LabelForeColor)
+                centred.Alignment = StringAlignment.Center
                 centred.LineAlignment = StringAlignment.Center
                 centred.Trimming = StringTrimming.EllipsisCharacter
-                For k As Integer = 0 To slots.Count - 1
-                    Dim start As Single = If(horizontal, area.Top, area.Left) + k * slotSize
-                    Dim nameBox As RectangleF = If(horizontal,
-                        New RectangleF(plot.Left, start, nameSize - 4, slotSize),
-                        New RectangleF(start, area.Bottom + 2, slotSize, textHeight))
-                    g.DrawString(names(k), font, Brushes.Black, nameBox, centred)
-                    For n As Integer = 0 To series.Count - 1
-                        Dim s As Series = series(n)
-                        Dim i As Integer = slots(k)
-                        If i >= s.Points.Items.Count OrElse s.Points.Items(i).Value <= 0 Then Continue For
-                        Dim p As DataPoint = s.Points.Items(i)
-                        Dim length As Single = CSng(p.Value / maximum * If(horizontal, area.Width, area.Height))
-                        Dim offset As Single = start + slotSize * 0.15F + n * barSize
-                        Dim bar As RectangleF = If(horizontal,
-                            New RectangleF(area.Left, offset, length, barSize),
-                            New RectangleF(offset, area.Bottom - length, barSize, length))
-                        Using brush As New SolidBrush(ColorOf(s, n, i))
-                            g.FillRectangle(brush, bar)
-                        End Using
-                        If s.IsValueShownAsLabel AndAlso s.LabelForeColor.A > 0 Then
-                            Using brush As New SolidBrush(s.LabelForeColor), near As New StringFormat()
-                                near.Alignment = If(horizontal, StringAlignment.Near, StringAlignment.Center)
-                                near.LineAlignment = If(horizontal, StringAlignment.Center, StringAlignment.Far)
-                                Dim at As PointF = If(horizontal, New PointF(bar.Right + 2, bar.Top + bar.Height / 2),
-                                                      New PointF(bar.Left + bar.Width / 2, bar.Top - 1))
-                                g.DrawString(s.FormatValue(p.Value), s.Font, brush, at, near)
-                            End Using
-                        End If
-                    Next
+                above.Alignment = StringAlignment.Center
+                above.LineAlignment = StringAlignment.Far
+                For k As Integer = 0 To points.Count - 1
+                    Dim p As DataPoint = points(k)
+                    Dim start As Single = area.Left + k * slotSize
+                    g.DrawString(p.Label, s.Font, Brushes.Black, New RectangleF(start, area.Bottom + 2, slotSize, textHeight), centred)
+                    Dim length As Single = CSng(p.Value / maximum * area.Height)
+                    Dim bar As New RectangleF(start + slotSize * 0.15F, area.Bottom - length, slotSize * 0.7F, length)
+                    Using brush As New SolidBrush(ColorOf(s, s.Points.Items.IndexOf(p)))
+                        g.FillRectangle(brush, bar)
+                    End Using
+                    If s.IsValueShownAsLabel AndAlso s.LabelForeColor.A > 0 Then
+                        g.DrawString(s.FormatValue(p.Value), s.Font, labelBrush, New PointF(bar.Left + bar.Width / 2, bar.Top - 1), above)
+                    End If
                 Next
             End Using
-            If horizontal Then
-                g.DrawLine(Pens.Gray, area.Left, area.Top, area.Left, area.Bottom)
-            Else
-                g.DrawLine(Pens.Gray, area.Left, area.Bottom, area.Right, area.Bottom)
-            End If
+            g.DrawLine(Pens.Gray, area.Left, area.Bottom, area.Right, area.Bottom)
         End Sub
 
     End Class
