@@ -21,11 +21,12 @@ namespace SHA512
 
         public string GenerateHash(string file)
         {
+            Stream stream = null;
             try
             {
                 var generator = new SHA512Managed();
 
-                Stream stream = new FileStream(file, FileMode.Open, FileAccess.Read);
+                stream = new FileStream(file, FileMode.Open, FileAccess.Read);
                 byte[] generatedHash = generator.ComputeHash(stream);
                 StringBuilder sb = new StringBuilder();
 
@@ -45,6 +46,11 @@ namespace SHA512
                 // exception, so one unreadable file leaves an empty SHA512 entry rather than
                 // stopping the catalogue.
                 return string.Empty;
+            }
+            finally
+            {
+                // A read that fails partway closes the file as well.
+                if (stream != null) stream.Close();
             }
         }
     }

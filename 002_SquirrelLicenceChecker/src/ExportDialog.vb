@@ -33,9 +33,9 @@ Friend NotInheritable Class ExportDialog
         Dim dataWorker As New ItemFilter(projects, ComboBoxProjects.Text)
         Dim ext As String = IO.Path.GetExtension(filePath)
         Dim filter As PeriodLabel
-        ' The export type comes only from the extension of the chosen path; any other extension
-        ' writes nothing.
-        Select Case ext
+        ' The export type comes only from the extension of the chosen path, in any case; any other
+        ' extension writes nothing.
+        Select Case ext.ToLowerInvariant()
             Case ".xls"
                 filter = New PeriodLabel(ExportFormat.Xls)
                 dataWorker.writeToFile(filter, filePath)
@@ -54,6 +54,7 @@ Friend NotInheritable Class ExportDialog
         If filePicker.ShowDialog = Windows.Forms.DialogResult.OK Then
             Export(filePicker.FileName)
         End If
+        filePicker.Dispose()
 
         ' The dialog closes whether or not the save dialog was confirmed.
         Me.Close()

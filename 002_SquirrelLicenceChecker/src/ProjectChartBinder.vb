@@ -17,41 +17,41 @@ Friend NotInheritable Class ProjectChartBinder
     Dim iProjectCount As Integer = _projects.Count
 
     Dim iIterator As Integer = 0
-    ' VB array bounds are upper indices, so each array has Count + 1 slots and the last one stays
-    ' Nothing or 0.
-    Dim sProjectNames(iProjectCount) As String
-    Dim dProjectTime(iProjectCount) As Double
+    ' VB array bounds are upper indices, so each array has one slot per project.
+    Dim sProjectNames(iProjectCount - 1) As String
+    Dim dProjectTime(iProjectCount - 1) As Double
     Dim prTemp As Project
 
     For Each iProject As IProject In _projects
       ' An element that is not a Project throws InvalidCastException here.
       prTemp = CType(iProject, Project)
 
-      ' A repeated name adds its minutes to the first slot with that name, but iIterator still
-      ' advances and leaves that slot Nothing with 0.
+      ' A repeated name adds its minutes to the first slot with that name and takes no slot.
       If sProjectNames.Contains(prTemp.Name) Then
         dProjectTime(Array.IndexOf(sProjectNames, prTemp.Name)) += prTemp.CurrentTask.DurationInMinutes
       Else
         sProjectNames(iIterator) = prTemp.Name
         dProjectTime(iIterator) = prTemp.CurrentTask.DurationInMinutes
+        iIterator += 1
       End If
 
-      iIterator += 1
-
     Next
+    ' The slots that repeated names left unused are dropped.
+    ReDim Preserve sProjectNames(iIterator - 1)
+    ReDim Preserve dProjectTime(iIterator - 1)
 
     ProjectsChart.Series(0).Points.DataBindXY(sProjectNames, New IEnumerable() {dProjectTime})
-    ProjectsChart.Series(0).YValueType = ChartValueType.DateTime
+    ProjectsChart.Series(0).YValueType = ChartValueType.Double
     projectsChart.Series(0).IsVisibleInLegend = True
     projectsChart.Series(0).IsValueShownAsLabel = True
-    ProjectsChart.ChartAreas(0).AxisY.LabelStyle.Format = "dd\.HH:mm"
+    ProjectsChart.ChartAreas(0).AxisY.LabelStyle.Format = "0"
 
   End Sub
   Friend Sub BindDescriptionChart(ByVal ProjectsChart As System.Windows.Forms.DataVisualization.Charting.Chart)
     Dim iProjectCount As Integer = _projects.Count
     Dim iIterator As Integer = 0
-    Dim sTaskDescriptions(iProjectCount) As String
-    Dim dProjectTime(iProjectCount) As Double
+    Dim sTaskDescriptions(iProjectCount - 1) As String
+    Dim dProjectTime(iProjectCount - 1) As Double
 
     For Each iProject As Project In _projects
       ' Long descriptions are cut to 20 characters plus an ellipsis: a 25-character text shows as
@@ -67,7 +67,7 @@ Friend NotInheritable Class ProjectChartBinder
     Next
 
     ProjectsChart.Series(0).Points.DataBindXY(sTaskDescriptions, New IEnumerable() {dProjectTime})
-    ProjectsChart.Series(0).YValueType = ChartValueType.DateTime
+    ProjectsChart.Series(0).YValueType = ChartValueType.Double
   End Sub
 
 End Class

@@ -28,8 +28,9 @@ Friend Class ProjectExportForm
     Private Sub exporterMethod(ByVal filePath As String)
         Dim projectExtractor As New ItemFilter(Me.Projects, Me.ProjectComboBox.Text)
         Dim extension As String = System.IO.Path.GetExtension(filePath)
-        ' The comparison is case-sensitive, so ".XLSX" or any other extension writes no file.
-        Select Case extension
+        ' The comparison ignores case, so ".XLSX" writes an .xlsx file; any other extension writes
+        ' no file.
+        Select Case extension.ToLowerInvariant()
             Case ".xlsx"
                 Dim exporterDocXls As New PeriodLabel(ExportFormat.Xlsx)
                 projectExtractor.writeToFile(exporterDocXls, filePath)
@@ -48,6 +49,7 @@ Friend Class ProjectExportForm
         If (saveFile.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
             exporterMethod(saveFile.FileName)
         End If
+        saveFile.Dispose()
         ' The dialog closes after one attempt, whether it was saved or cancelled.
         Me.Close()
     End Sub

@@ -107,9 +107,10 @@ Friend NotInheritable Class AppSettings2
         Dim parts() As String
         If File.Exists(PathHelper.LogPath()) Then
             'file exists reading in settings
+            Dim reader As StreamReader = Nothing
 
             Try
-                Dim reader As New StreamReader(PathHelper.LogPath())
+                reader = New StreamReader(PathHelper.LogPath())
                 ' Peek returns -1 at the end of the stream, so an empty file changes nothing.
                 Do While reader.Peek <> -1
                     line = reader.ReadLine()
@@ -156,6 +157,9 @@ Friend NotInheritable Class AppSettings2
                 Dim inst As New MessageDialog(StringResolver.GetString(520713063), ex.Message, MessageKind.TypeError)
                 inst.ShowMessage()
 
+            Finally
+                ' A read that stopped on a bad value closes the file as well.
+                If reader IsNot Nothing Then reader.Close()
             End Try
 
         End If

@@ -40,7 +40,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Enum ChartValueType
         Auto = 0
-        DateTime = 8
+        [Double] = 1
     End Enum
 
     Public Enum ChartImageFormat

@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports System.Windows.Forms.DataVisualization.Charting
 
 Public Class TrackingTests
 
@@ -92,8 +93,9 @@ Public Class TrackingTests
             Add(form, "Alpha", "b", d2, "01:00:00")
             Add(form, "Alpha", "a", d1, "00:45:00")
             Assert.Equal({d2.ToString() & "|ann|Alpha|01:00:00|b", d1.ToString() & "|ann|Alpha|01:15:00|a"}, Rows(form))
-            ' Five entries plus the binder's empty last slot.
-            Assert.Equal(6, form.ProjectChart.Series(0).Points.Count)
+            ' One point per entry, its minutes as a number.
+            Assert.Equal(5, form.ProjectChart.Series(0).Points.Count)
+            Assert.Equal(ChartValueType.Double, form.ProjectChart.Series(0).YValueType)
             Assert.Equal("04:30:00   Total: 04:30:00   Average per day: 01:30:00", form.SummaryLabel.Text)
         End Using
     End Sub
