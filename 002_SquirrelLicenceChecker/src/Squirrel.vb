@@ -551,6 +551,7 @@ Friend NotInheritable Class Report
                     writer.WriteText(dialog.FileName, aChart)
             End Select
         End If
+        dialog.Dispose()
     End Sub
 
     Friend Sub SaveAll()
@@ -569,8 +570,8 @@ Friend NotInheritable Class Report
         End Sub
 
         ''' <summary>
-        ''' Writes one row per entry to an Excel file: the old format for a name ending in .xls,
-        ''' the new one for any other.
+        ''' Writes one row per entry to an Excel file: the old format for a name ending in .xls in
+        ''' any case, the new one for any other.
         ''' </summary>
         Friend Sub Write(ByVal aFile As String, ByVal aChart As ChartContext)
             Write(aFile, aChart, Nothing)
@@ -581,7 +582,7 @@ Friend NotInheritable Class Report
         ''' </summary>
         Friend Sub Write(ByVal aFile As String, ByVal aChart As ChartContext, ByVal aImage As Image)
             Dim book As NPOI.SS.UserModel.IWorkbook
-            If aFile.EndsWith(".xls") Then
+            If aFile.EndsWith(".xls", StringComparison.OrdinalIgnoreCase) Then
                 book = New NPOI.HSSF.UserModel.HSSFWorkbook()
             Else
                 book = New NPOI.XSSF.UserModel.XSSFWorkbook()
