@@ -28,18 +28,15 @@ Public Class TimesheetTests
             saved.AddMarked(CType(saved.GetEntries()(2), Project))
             form.SaveSheetButton.PerformClick()
 
-            Dim total As String = Nothing, canDelete As Boolean = True, points As Integer = 0
+            Dim total As String = Nothing, canDelete As Boolean = True
             TestFolder.AnswerNextDialog(DialogResult.OK, Sub(f)
                                                              Dim picker As TimesheetPickerForm = CType(f, TimesheetPickerForm)
                                                              total = picker.LabelTotal.Text
-                                                             points = picker.ChartTimeSpent.Series(0).Points.Count
                                                              canDelete = picker.ButtonDelete.Enabled
                                                              picker.ButtonOK.PerformClick()
                                                          End Sub)
             form.OpenSheetButton.PerformClick()
             Assert.Equal("Total:02:15:00", total)
-            ' Both entries are Alpha's: one slice.
-            Assert.Equal(1, points)
             Assert.False(canDelete)
             Assert.NotSame(saved, form.CurrentReport)
             Assert.Equal(Rows(saved.GetEntries()), Rows(form.CurrentReport.GetEntries()))

@@ -93,7 +93,7 @@ Public Class TrackingTests
             Add(form, "Alpha", "b", d2, "01:00:00")
             Add(form, "Alpha", "a", d1, "00:45:00")
             Assert.Equal({d2.ToString() & "|ann|Alpha|01:00:00|b", d1.ToString() & "|ann|Alpha|01:15:00|a"}, Rows(form))
-            ' One point per entry, its minutes as a number.
+            ' One point per entry, its minutes as a number and not a date.
             Assert.Equal(5, form.ProjectChart.Series(0).Points.Count)
             Assert.Equal(ChartValueType.Double, form.ProjectChart.Series(0).YValueType)
             Assert.Equal("04:30:00   Total: 04:30:00   Average per day: 01:30:00", form.SummaryLabel.Text)
