@@ -1,4 +1,3 @@
-Imports Sdk
 Imports Interfaces
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ExportDialog

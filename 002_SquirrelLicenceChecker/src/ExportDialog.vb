@@ -1,5 +1,4 @@
 Imports Interfaces
-Imports Sdk
 
 ''' <summary>
 ''' Dialog that lists project names and exports the time records of the one chosen.

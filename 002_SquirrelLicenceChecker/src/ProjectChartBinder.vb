@@ -1,5 +1,4 @@
 Imports Interfaces
-Imports Sdk
 Imports System.Windows.Forms.DataVisualization
 Imports System.Windows.Forms.DataVisualization.Charting
 
@@ -20,18 +19,16 @@ Friend NotInheritable Class ProjectChartBinder
     ' VB array bounds are upper indices, so each array has one slot per project.
     Dim sProjectNames(iProjectCount - 1) As String
     Dim dProjectTime(iProjectCount - 1) As Double
-    Dim prTemp As Project
 
-    For Each iProject As IProject In _projects
-      ' An element that is not a Project throws InvalidCastException here.
-      prTemp = CType(iProject, Project)
+    ' An element that is not a Project throws InvalidCastException here.
+    For Each project As Project In _projects
 
       ' A repeated name adds its minutes to the first slot with that name and takes no slot.
-      If sProjectNames.Contains(prTemp.Name) Then
-        dProjectTime(Array.IndexOf(sProjectNames, prTemp.Name)) += prTemp.CurrentTask.DurationInMinutes
+      If sProjectNames.Contains(project.Name) Then
+        dProjectTime(Array.IndexOf(sProjectNames, project.Name)) += project.CurrentTask.DurationInMinutes
       Else
-        sProjectNames(iIterator) = prTemp.Name
-        dProjectTime(iIterator) = prTemp.CurrentTask.DurationInMinutes
+        sProjectNames(iIterator) = project.Name
+        dProjectTime(iIterator) = project.CurrentTask.DurationInMinutes
         iIterator += 1
       End If
 
@@ -42,8 +39,8 @@ Friend NotInheritable Class ProjectChartBinder
 
     ProjectsChart.Series(0).Points.DataBindXY(sProjectNames, New IEnumerable() {dProjectTime})
     ProjectsChart.Series(0).YValueType = ChartValueType.Double
-    projectsChart.Series(0).IsVisibleInLegend = True
-    projectsChart.Series(0).IsValueShownAsLabel = True
+    ProjectsChart.Series(0).IsVisibleInLegend = True
+    ProjectsChart.Series(0).IsValueShownAsLabel = True
     ProjectsChart.ChartAreas(0).AxisY.LabelStyle.Format = "0"
 
   End Sub
@@ -53,15 +50,15 @@ Friend NotInheritable Class ProjectChartBinder
     Dim sTaskDescriptions(iProjectCount - 1) As String
     Dim dProjectTime(iProjectCount - 1) As Double
 
-    For Each iProject As Project In _projects
+    For Each project As Project In _projects
       ' Long descriptions are cut to 20 characters plus an ellipsis: a 25-character text shows as
       ' 21. Duplicates are not merged here.
-      If iProject.CurrentTask.Description.Length > 20 Then
-        sTaskDescriptions(iIterator) = iProject.CurrentTask.Description.Substring(0, 20) & "…"
+      If project.CurrentTask.Description.Length > 20 Then
+        sTaskDescriptions(iIterator) = project.CurrentTask.Description.Substring(0, 20) & "…"
       Else
-        sTaskDescriptions(iIterator) = iProject.CurrentTask.Description
+        sTaskDescriptions(iIterator) = project.CurrentTask.Description
       End If
-      dProjectTime(iIterator) = iProject.CurrentTask.DurationInMinutes
+      dProjectTime(iIterator) = project.CurrentTask.DurationInMinutes
       iIterator += 1
 
     Next

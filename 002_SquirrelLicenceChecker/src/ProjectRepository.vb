@@ -1,5 +1,4 @@
 Imports Interfaces
-Imports Sdk
 ''' <summary>
 ''' Holds the loaded projects keyed by name.
 ''' </summary>
