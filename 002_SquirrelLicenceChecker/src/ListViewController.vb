@@ -1,5 +1,5 @@
 ''' <summary>
-''' Rows use columns 0 date, 1 project, 2 client, 3 duration, 4 task. FindItem and ShowReport rely
+''' Rows use columns 0 date, 1 user, 2 project, 3 duration, 4 task. FindItem and ShowReport rely
 ''' on this order, and slot 5 stays empty.
 ''' </summary>
 Friend NotInheritable Class ListViewController
@@ -16,13 +16,13 @@ Friend NotInheritable Class ListViewController
         pMinutes = 0.0
         pTimer = New Timer
         pTimer.Interval = 60000
-        AddHandler pTimer.Tick, AddressOf VoodooDotIdle
+        AddHandler pTimer.Tick, AddressOf Timer_Tick
     End Sub
 
     Friend Sub AddItem(ByVal aEntry As TimeEntry)
         Dim cols(5) As String
         cols(0) = aEntry.GetStartDate()
-        cols(1) = aEntry.GetProject()
+        cols(1) = aEntry.GetUser()
         cols(2) = aEntry.GetClient().GetName()
         cols(3) = aEntry.GetDurationText()
         cols(4) = aEntry.GetTask()
@@ -38,11 +38,11 @@ Friend NotInheritable Class ListViewController
         Dim index As Integer
         Dim total, existing As TimeSpan
 
-        ' Entries with the same date, project, client and task merge into one row with their
+        ' Entries with the same date, user, project and task merge into one row with their
         ' durations summed. The duration format must produce text that TimeSpan.Parse accepts.
         For Each entry In aReport.GetEntries()
             cols(0) = entry.GetOwner().GetStartDate()
-            cols(1) = entry.GetOwner().GetProject()
+            cols(1) = entry.GetOwner().GetUser()
             cols(2) = entry.GetOwner().GetClient().GetName()
             cols(3) = entry.GetOwner().GetDurationText()
             cols(4) = entry.GetOwner().GetTask()
@@ -79,7 +79,7 @@ Friend NotInheritable Class ListViewController
 
         For Each entry In aReport.GetMarked()
             cols(0) = entry.GetOwner().GetStartDate()
-            cols(1) = entry.GetOwner().GetProject()
+            cols(1) = entry.GetOwner().GetUser()
             cols(2) = entry.GetOwner().GetClient().GetName()
             cols(3) = entry.GetOwner().GetDurationText()
             cols(4) = entry.GetOwner().GetTask()
@@ -98,12 +98,12 @@ Friend NotInheritable Class ListViewController
         Dim task, client As String
         Dim index As Integer
         Dim started As String = aItem.SubItems(0).Text
-        Dim projectName As String = aItem.SubItems(1).Text
+        Dim user As String = aItem.SubItems(1).Text
         client = aItem.SubItems(2).Text
         task = aItem.SubItems(4).Text
         index = -1
         For i As Integer = 0 To pList.Items.Count - 1
-            If pList.Items(i).SubItems(0).Text = started And pList.Items(i).SubItems(1).Text = projectName And pList.Items(i).SubItems(2).Text = client And pList.Items(i).SubItems(4).Text = task Then
+            If pList.Items(i).SubItems(0).Text = started And pList.Items(i).SubItems(1).Text = user And pList.Items(i).SubItems(2).Text = client And pList.Items(i).SubItems(4).Text = task Then
                 index = i
             End If
         Next
@@ -172,7 +172,7 @@ Friend NotInheritable Class ListViewController
     ''' Ticks once a minute. A minute is counted only while not paused and with both an entry and a
     ''' label set.
     ''' </summary>
-    Private Sub VoodooDotIdle(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Timer_Tick(ByVal sender As Object, ByVal e As EventArgs)
         If Not pPaused AndAlso pSelected IsNot Nothing AndAlso pLabel IsNot Nothing Then
             pMinutes += 1
             pLabel.Text = TimeSpan.FromMinutes(pMinutes).ToString(StringResolver.GetString(520704666))

@@ -120,7 +120,7 @@ Friend Class MainForm
         Dim row As ListViewItem = EntryList.SelectedItems(0)
         Dim entry As Project
         For Each entry In pReport.GetEntries()
-            If Not entry.IsMarked() AndAlso entry.GetOwner().GetStartDate() = row.SubItems(0).Text AndAlso entry.GetOwner().GetProject() = row.SubItems(1).Text _
+            If Not entry.IsMarked() AndAlso entry.GetOwner().GetStartDate() = row.SubItems(0).Text AndAlso entry.GetOwner().GetUser() = row.SubItems(1).Text _
                 AndAlso entry.GetOwner().GetClient().GetName() = row.SubItems(2).Text AndAlso entry.GetOwner().GetTask() = row.SubItems(4).Text Then
                 entries.Add(entry)
             End If

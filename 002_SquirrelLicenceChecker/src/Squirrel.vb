@@ -272,10 +272,10 @@ Friend NotInheritable Class IdleWatcher
 
     Friend Sub New()
         pTimer = New Timer()
-        AddHandler pTimer.Tick, AddressOf VoodooDotIdle
+        AddHandler pTimer.Tick, AddressOf Timer_Tick
     End Sub
 
-    Private Sub VoodooDotIdle(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Timer_Tick(ByVal sender As Object, ByVal e As EventArgs)
         ' aLimit must be in the same unit GetIdleTime returns. An idle time exactly equal to the
         ' limit counts as not idle.
         If SquirrelWin32.Win32.GetIdleTime() > pLimit Then
@@ -306,69 +306,69 @@ End Class
 ''' </summary>
 Friend NotInheritable Class TimeEntry
     Implements Interfaces.ITask
-    Private pProgName As String
-    Private pFilePath As String
+    Private pUser As String
+    Private pTask As String
     Private pTimeStart As Date
-    Private pNow As Boolean
-    Private pActualRow As Project
+    Private pPaused As Boolean
+    Private pProject As Project
     Private pElapsed As Double
     Private WithEvents pTimer As Timer
-    Private pSelfRep As ApplicationInfo
+    Private pRecord As ApplicationInfo
 
-    Friend Sub New(ByVal aProg As String, ByVal aFilePath As String, ByVal aVal As Project)
+    Friend Sub New(ByVal aUser As String, ByVal aTask As String, ByVal aVal As Project)
         pElapsed = 0.0
-        pProgName = aProg
-        pFilePath = aFilePath
+        pUser = aUser
+        pTask = aTask
         pTimeStart = Date.Now
-        pActualRow = aVal
+        pProject = aVal
         pTimer = New Timer
         pTimer.Interval = 300000
-        AddHandler pTimer.Tick, AddressOf VoodooDotIdle
+        AddHandler pTimer.Tick, AddressOf Timer_Tick
         ' This runs after pTimeStart is set, because the record takes its date from GetStartDate.
-        pSelfRep = CreateRecord(aProg, aFilePath, aVal.GetName(), Me.GetStartDate())
+        pRecord = CreateRecord(aUser, aTask, aVal.GetName(), Me.GetStartDate())
     End Sub
 
-    Friend Sub New(ByVal aProg As String, ByVal aFilePath As String, ByVal aVal As Project, ByVal aTS As String, ByVal aElap As String)
+    Friend Sub New(ByVal aUser As String, ByVal aTask As String, ByVal aVal As Project, ByVal aStart As String, ByVal aElapsed As String)
         pElapsed = 0.0
-        pProgName = aProg
-        pFilePath = aFilePath
-        pActualRow = aVal
-        pTimeStart = Date.Parse(aTS)
+        pUser = aUser
+        pTask = aTask
+        pProject = aVal
+        pTimeStart = Date.Parse(aStart)
         ' Restores a saved entry. For example, "01:30:00" becomes 90 minutes.
-        pElapsed = TimeSpan.Parse(aElap).TotalMinutes
+        pElapsed = TimeSpan.Parse(aElapsed).TotalMinutes
         pTimer = New Timer
         pTimer.Interval = 300000
-        AddHandler pTimer.Tick, AddressOf VoodooDotIdle
-        pSelfRep = CreateRecord(aProg, aFilePath, aVal.GetName(), aTS)
+        AddHandler pTimer.Tick, AddressOf Timer_Tick
+        pRecord = CreateRecord(aUser, aTask, aVal.GetName(), aStart)
 
     End Sub
 
-    Private Function CreateRecord(ByVal aProg As String, ByVal aPath As String, ByVal aName As String, ByVal aDate As String) As ApplicationInfo
-        Dim record As New ApplicationInfo(aDate, aProg, aName, aPath)
+    Private Function CreateRecord(ByVal aUser As String, ByVal aTask As String, ByVal aName As String, ByVal aDate As String) As ApplicationInfo
+        Dim record As New ApplicationInfo(aDate, aUser, aName, aTask)
         Return record
     End Function
 
     Friend Function GetRecord() As ApplicationInfo
-        Return pSelfRep
+        Return pRecord
     End Function
 
     Friend Function GetClient() As Project
-        Return pActualRow
+        Return pProject
     End Function
 
     Friend Sub SetClient(ByVal aVal As Project)
-        pActualRow = aVal
+        pProject = aVal
     End Sub
 
     Friend Function IsPaused() As Boolean
-        Return pNow
+        Return pPaused
     End Function
 
-    Friend Function GetProject() As String
-        Return pProgName
+    Friend Function GetUser() As String
+        Return pUser
     End Function
     Friend Function GetTask() As String
-        Return pFilePath
+        Return pTask
     End Function
     Friend Function GetStartDate() As String
         Return pTimeStart.ToString(StringResolver.GetString(520704443))
@@ -424,8 +424,8 @@ Friend NotInheritable Class TimeEntry
     ''' ticking.
     ''' </summary>
     Friend Sub ToggleTimer()
-        If pNow Then
-            pNow = False
+        If pPaused Then
+            pPaused = False
         Else
             pTimer.Start()
         End If
@@ -433,17 +433,17 @@ Friend NotInheritable Class TimeEntry
 
     Friend Sub StopTimer()
         pTimer.Stop()
-        If pNow Then pNow = False
+        If pPaused Then pPaused = False
     End Sub
 
     Friend Sub MarkPaused()
-        pNow = True
+        pPaused = True
     End Sub
 
-    Private Sub VoodooDotIdle(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Timer_Tick(ByVal sender As Object, ByVal e As EventArgs)
 
         ' Ticks that fall while paused are dropped whole, so a pause costs whole 5-minute steps.
-        If pNow = False Then
+        If pPaused = False Then
             pElapsed += 5
         End If
 
@@ -633,7 +633,7 @@ Friend NotInheritable Class Report
             Dim rows As New List(Of String())
             Dim entry As Project
             For Each entry In aChart.AvailableProjects
-                rows.Add(New String() {entry.GetOwner().GetStartDate(), entry.GetOwner().GetProject(), entry.GetName(), entry.GetOwner().GetDurationText(), entry.GetOwner().GetTask()})
+                rows.Add(New String() {entry.GetOwner().GetStartDate(), entry.GetOwner().GetUser(), entry.GetName(), entry.GetOwner().GetDurationText(), entry.GetOwner().GetTask()})
             Next
             Return rows
         End Function

@@ -15,7 +15,7 @@ Friend Class TaskEditForm
             Me.ComboBoxProjects.Items.Add(s.Key)
         Next
         Me.ComboBoxProjects.Text = ti.GetClient().GetName()
-        Me.TextBoxUsername.Text = ti.GetProject()
+        Me.TextBoxUsername.Text = ti.GetUser()
         Me.TextBoxDescription.Text = ti.GetTask()
         Me.TaskDuration.Value = Date.Parse(ti.GetDurationText())
         Me.TaskDateControl.Value = Date.Parse(ti.GetStartDate())

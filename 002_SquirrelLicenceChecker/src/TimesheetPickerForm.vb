@@ -103,7 +103,7 @@ Friend Class TimesheetPickerForm
 
         For i As Integer = 0 To mnewTimeSheet.GetEntries().Count - 1
             Dim v_step As Project = CType(mnewTimeSheet.GetEntries()(i), Project)
-            Dim alldata As New TimeEntry(v_step.GetOwner().GetProject(), v_step.GetOwner().GetTask(), v_step, v_step.GetOwner().GetStartDate(), v_step.GetOwner().GetDurationText())
+            Dim alldata As New TimeEntry(v_step.GetOwner().GetUser(), v_step.GetOwner().GetTask(), v_step, v_step.GetOwner().GetStartDate(), v_step.GetOwner().GetDurationText())
             ' The owner is replaced before Clone so the merged copy is taken after the change.
             v_step.SetOwner(alldata)
 

@@ -16,7 +16,7 @@ Public Class TimesheetTests
 
     Friend Shared Function Rows(ByVal entries As IEnumerable) As String()
         Return entries.Cast(Of Project)().Where(Function(p) Not p.IsMarked()).Select(Function(p) String.Join("|", p.GetOwner().GetStartDate(),
-            p.GetOwner().GetProject(), p.GetName(), p.GetOwner().GetDurationText(), p.GetOwner().GetTask())).ToArray()
+            p.GetOwner().GetUser(), p.GetName(), p.GetOwner().GetDurationText(), p.GetOwner().GetTask())).ToArray()
     End Function
 
     <Fact>

@@ -144,7 +144,7 @@ Friend Module Reach
 
     ''' <summary>One tick of the object's private timer handler.</summary>
     Friend Sub Tick(ByVal o As Object)
-        Run(o, "VoodooDotIdle", Nothing, EventArgs.Empty)
+        Run(o, "Timer_Tick", Nothing, EventArgs.Empty)
     End Sub
 
     Friend Function NewEntry(ByVal name As String, ByVal task As String, ByVal day As Date, ByVal duration As String) As Project
