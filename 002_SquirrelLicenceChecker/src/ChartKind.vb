@@ -5,6 +5,4 @@
 Friend Enum ChartKind
     Productivity_Hours
     Productivity_KnowHow
-    eChartTypePie = Productivity_Hours
-    Kmeans = Productivity_KnowHow
 End Enum

@@ -42,7 +42,7 @@ Friend NotInheritable Class ChartListSync
     Private Sub Refresh(ByVal context As ChartContext)
         ' The presenter draws the context on the chart and gives the total for the title, which is
         ' rebuilt on every call.
-        Dim fx As ChartPresenter = New ChartPresenter(context, chrCluster, ChartKind.Kmeans)
+        Dim fx As ChartPresenter = New ChartPresenter(context, chrCluster, ChartKind.Productivity_KnowHow)
         fxTitle = StringResolver.GetString(520700786) & fx.GetTotalHrs()
     End Sub
 

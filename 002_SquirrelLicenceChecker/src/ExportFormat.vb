@@ -1,7 +1,6 @@
 ''' <summary>
-''' The kinds of file an export writes. The chart-type names are the ones PeriodLabel gives a
-''' save-dialog filter: a pie is the Excel file, a line the Excel file with the chart, a bar the CSV
-''' file.
+''' The kinds of file an export writes. PeriodLabel gives the first three a save-dialog filter: the
+''' Excel file, the Excel file with the chart and the CSV file.
 ''' </summary>
 Friend Enum ExportFormat
     Excel
@@ -9,7 +8,4 @@ Friend Enum ExportFormat
     Csv
     Xlsx
     Xls
-    eChartTypePie = Excel
-    eChartTypeLine = ExcelWithChart
-    eChartTypeBar = Csv
 End Enum

@@ -40,7 +40,7 @@ Friend NotInheritable Class ItemFilter
     ''' </summary>
     Friend Sub writeToFile(ByVal label As PeriodLabel, ByVal path As String)
         Dim writer As New Report.ReportWriter()
-        Select Case label.GetPeriod()
+        Select Case label.GetFormat()
             Case ExportFormat.Xlsx, ExportFormat.Xls
                 writer.Write(path, mcolProjects)
             Case ExportFormat.Csv

@@ -6,27 +6,27 @@ Imports System.Windows.Forms.DataVisualization
 Friend Class PeriodLabel
 
     Private mstrName As String
-    Private mnumChartType As ExportFormat
+    Private mnumFormat As ExportFormat
 
     ''' <summary>
     ''' Creates a new object
     ''' </summary>
-    ''' <param name="nNewchartType">The value held by the object</param>
-    Friend Sub New(ByVal nNewchartType As ExportFormat)
+    ''' <param name="nFormat">The value held by the object</param>
+    Friend Sub New(ByVal nFormat As ExportFormat)
 
-        ' Only the three chart types get a label; any other value leaves mstrName as Nothing, so
+        ' Only the three timesheet formats get a label; any other leaves mstrName as Nothing, so
         ' GetLabel returns Nothing.
-        Select Case nNewchartType
-            Case ExportFormat.eChartTypePie
-                mstrName = My.Resources.GlobalStrings.winMain_msgCreatePie
-            Case ExportFormat.eChartTypeLine
-                mstrName = My.Resources.GlobalStrings.winMain_msgCreateLine
-            Case ExportFormat.eChartTypeBar
-                mstrName = My.Resources.GlobalStrings.winMain_msgCreateBar
+        Select Case nFormat
+            Case ExportFormat.Excel
+                mstrName = My.Resources.GlobalStrings.winMain_filterExcel
+            Case ExportFormat.ExcelWithChart
+                mstrName = My.Resources.GlobalStrings.winMain_filterExcelChart
+            Case ExportFormat.Csv
+                mstrName = My.Resources.GlobalStrings.winMain_filterCsv
         End Select
 
         ' The value is stored even when no label was found.
-        mnumChartType = nNewchartType
+        mnumFormat = nFormat
     End Sub
 
     ''' <summary>
@@ -41,8 +41,8 @@ Friend Class PeriodLabel
     ''' Returns the value held by the object
     ''' </summary>
     ''' <returns>the current value</returns>
-    Friend Function GetPeriod() As ExportFormat
-        Return Me.mnumChartType
+    Friend Function GetFormat() As ExportFormat
+        Return Me.mnumFormat
     End Function
 
 End Class

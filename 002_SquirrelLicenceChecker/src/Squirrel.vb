@@ -542,7 +542,7 @@ Friend NotInheritable Class Report
         dialog.Filter = filter
         If dialog.ShowDialog() = DialogResult.OK Then
             writer = New ReportWriter(Me)
-            Select Case aPeriod.GetPeriod()
+            Select Case aPeriod.GetFormat()
                 Case ExportFormat.Excel
                     writer.Write(dialog.FileName, aChart)
                 Case ExportFormat.ExcelWithChart

@@ -109,7 +109,7 @@ Friend Class TimesheetPickerForm
 
             newdtRows.Add(CType(v_step.Clone(), Project))
         Next
-        Dim chartmanager As New ChartPresenter(newdtRows, ChartTimeSpent, ChartKind.eChartTypePie)
+        Dim chartmanager As New ChartPresenter(newdtRows, ChartTimeSpent, ChartKind.Productivity_Hours)
 
         Me.LabelTotal.Text = "Total:" & chartmanager.GetTotalHrs()
         ' With no current report, the button keeps its previous state.

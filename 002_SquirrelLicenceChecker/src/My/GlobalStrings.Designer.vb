@@ -25,27 +25,27 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized string similar to the save filter for Excel files.
         '''</summary>
-        Friend ReadOnly Property winMain_msgCreatePie() As String
+        Friend ReadOnly Property winMain_filterExcel() As String
             Get
-                Return ResourceManager.GetString("winMain_msgCreatePie")
+                Return ResourceManager.GetString("winMain_filterExcel")
             End Get
         End Property
 
         '''<summary>
         '''  Looks up a localized string similar to the save filter for Excel files with the chart.
         '''</summary>
-        Friend ReadOnly Property winMain_msgCreateLine() As String
+        Friend ReadOnly Property winMain_filterExcelChart() As String
             Get
-                Return ResourceManager.GetString("winMain_msgCreateLine")
+                Return ResourceManager.GetString("winMain_filterExcelChart")
             End Get
         End Property
 
         '''<summary>
         '''  Looks up a localized string similar to the save filter for CSV files.
         '''</summary>
-        Friend ReadOnly Property winMain_msgCreateBar() As String
+        Friend ReadOnly Property winMain_filterCsv() As String
             Get
-                Return ResourceManager.GetString("winMain_msgCreateBar")
+                Return ResourceManager.GetString("winMain_filterCsv")
             End Get
         End Property
     End Module
