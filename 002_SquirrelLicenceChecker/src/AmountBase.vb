@@ -3,7 +3,7 @@ Partial Friend Class AmountBase
     ''' <summary>
     ''' Adds the hours of every entry in the context to the score.
     ''' </summary>
-    Friend Sub mdblScoreAddValue(ByVal pobjContext As ChartContext)
+    Friend Sub AddToScore(ByVal pobjContext As ChartContext)
         Dim objProject As Project
         For Each objProject In pobjContext.AvailableProjects
             mdblScore += objProject.GetOwner().GetMinutes() / 60

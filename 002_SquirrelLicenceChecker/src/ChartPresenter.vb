@@ -11,29 +11,29 @@ Friend Class ChartPresenter
     ''' <summary>
     ''' Constructor
     ''' </summary>
-    ''' <param name="oCalcSummary">The context from which the data is taken</param>
+    ''' <param name="oContext">The context from which the data is taken</param>
     ''' <param name="oCh">The chart that is filled</param>
-    ''' <param name="enumSummaryType">The layout to apply</param>
-    Friend Sub New(ByVal oCalcSummary As ChartContext, ByRef oCh As Chart, ByVal enumSummaryType As ChartKind)
+    ''' <param name="enumKind">The layout to apply</param>
+    Friend Sub New(ByVal oContext As ChartContext, ByRef oCh As Chart, ByVal enumKind As ChartKind)
         ' Stored before the layout call because both layout methods draw into this field.
         ch = oCh
 
         ' Any other ChartKind leaves the chart unchanged.
-        Select Case enumSummaryType
+        Select Case enumKind
             Case ChartKind.Productivity_Hours
-                ApplyPrimaryLayout(oCalcSummary)
+                ApplyPrimaryLayout(oContext)
             Case ChartKind.Productivity_KnowHow
-                ApplySecondaryLayout(oCalcSummary)
+                ApplySecondaryLayout(oContext)
         End Select
     End Sub
 
     ''' <summary>
     ''' Applies the primary chart layout
     ''' </summary>
-    ''' <param name="oCalcSummary">Context containing the summary information</param>
-    Friend Sub ApplyPrimaryLayout(ByVal oCalcSummary As ChartContext)
+    ''' <param name="oContext">Context containing the summary information</param>
+    Friend Sub ApplyPrimaryLayout(ByVal oContext As ChartContext)
         'Build a new basechart with his axisses, charttypes etc.
-        Dim chartBuilder As New ProjectChartBinder(oCalcSummary.AvailableProjects)
+        Dim chartBuilder As New ProjectChartBinder(oContext.AvailableProjects)
 
         ' The lines below index Series(0), so the builder must have added at least one series.
         chartBuilder.BindDurationChart(ch)
@@ -42,7 +42,7 @@ Friend Class ChartPresenter
         ch.Series(0).LabelForeColor = Color.Transparent
 
         ' Config the series
-        mdblScoreAddValue(oCalcSummary)
+        AddToScore(oContext)
 
     End Sub
 
@@ -50,9 +50,9 @@ Friend Class ChartPresenter
     ''' Applies the secondary chart layout; it differs from the primary one only in the builder
     ''' call.
     ''' </summary>
-    Friend Sub ApplySecondaryLayout(ByVal oCalcSummary As ChartContext)
+    Friend Sub ApplySecondaryLayout(ByVal oContext As ChartContext)
         'Build a new basechart with his axisses, charttypes etc.
-        Dim chartBuilder As New ProjectChartBinder(oCalcSummary.AvailableProjects)
+        Dim chartBuilder As New ProjectChartBinder(oContext.AvailableProjects)
 
         chartBuilder.BindDescriptionChart(ch)
 
@@ -60,7 +60,7 @@ Friend Class ChartPresenter
         ch.Series(0).LabelForeColor = Color.Transparent
 
         ' Config the series
-        mdblScoreAddValue(oCalcSummary)
+        AddToScore(oContext)
 
     End Sub
 

@@ -3,11 +3,11 @@ Partial Friend Class AmountBase
     Private mdblScore As Double
 
     ''' <summary>
-    ''' Score is zeroed before mdblScoreAddValue runs, so that call always starts from zero.
+    ''' Score is zeroed before AddToScore runs, so that call always starts from zero.
     ''' </summary>
     Friend Sub New(ByVal pobjContext As ChartContext)
         mdblScore = 0
-        mdblScoreAddValue(pobjContext)
+        AddToScore(pobjContext)
     End Sub
 
     Friend Sub New()
@@ -68,7 +68,7 @@ Friend NotInheritable Class ItemCopier
             objContext.Add(CType(objProject.Clone(), Project))
         Next
         ' The implicit parameterless base constructor has already set the score to zero.
-        Call Me.mdblScoreAddValue(objContext)
+        Call Me.AddToScore(objContext)
     End Sub
 
 End Class
