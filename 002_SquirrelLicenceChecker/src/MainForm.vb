@@ -208,7 +208,7 @@ Friend Class MainForm
     End Sub
 
     Private Sub PastEntryButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PastEntryButton.Click
-        Dim dialog As New AddTaskForm2(pRegistry, pSettings)
+        Dim dialog As New AddPastEntryForm(pRegistry, pSettings)
         If dialog.ShowDialog(Me) = DialogResult.OK Then
             pReport.AddEntry(dialog.CloneSelectedProject())
             RefreshView()

@@ -38,7 +38,7 @@ Public Class TrackingTests
     Public Sub PastEntryArrivesAsChosen()
         Using form As MainForm = NewForm()
             TestFolder.AnswerNextDialog(DialogResult.OK, Sub(f)
-                                                             Dim d As AddTaskForm2 = f
+                                                             Dim d As AddPastEntryForm = f
                                                              d.UsernameBox.Text = "ann" : d.DescriptionBox.Text = "past"
                                                              d.TaskDatePicker.Value = New Date(2024, 3, 25)
                                                              d.TaskDurationPicker.Value = Date.Today.AddMinutes(90)

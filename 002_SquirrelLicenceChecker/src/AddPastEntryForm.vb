@@ -1,4 +1,4 @@
-Friend Class AddTaskForm2
+Friend Class AddPastEntryForm
 
 #Region " Private Members "
 
@@ -27,14 +27,14 @@ Friend Class AddTaskForm2
     '/// <summary>
     '/// Direct constructor assigns form attributes (controls) appropriately.
     '/// </summary>
-    Friend Sub New(projects As ProjectRegistry, mainMeasure As AppSettings2)
+    Friend Sub New(projects As ProjectRegistry, userSettings As AppSettings2)
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
         Me.Font = System.Drawing.SystemFonts.MessageBoxFont
-        settings = mainMeasure
+        settings = userSettings
         Me.UsernameBox.Text = settings.GetNote()
         If projects.GetProjectCount() > 0 Then
             projectManager = projects
@@ -43,7 +43,7 @@ Friend Class AddTaskForm2
                 Me.ProjectsBox.Items.Add(projectItem.Key) ' Populate the combo box with the associated project items
             Next
             Me.ProjectsBox.Text = Me.ProjectsBox.Items(0).ToString
-            Me.TaskDurationPicker.Value = DateTime.Parse(Date.Now.Date)
+            Me.TaskDurationPicker.Value = Date.Now.Date
         Else
             Me.TaskItemsGroup.Enabled = False
         End If
@@ -82,11 +82,11 @@ Friend Class AddTaskForm2
     '/// </summary>
     Private Sub AddButton_Click(sender As Object, e As EventArgs) Handles AddButton.Click
 
-        Dim currentTaskType As Project
-        currentTaskType = projectManager.FindProject(ProjectsBox.Text)
+        Dim project As Project
+        project = projectManager.FindProject(ProjectsBox.Text)
         ' Create the task item and add it to the selected project.
-        newTask = New TimeEntry(UsernameBox.Text, DescriptionBox.Text, currentTaskType, Me.TaskDatePicker.Value.ToString(StringResolver.GetString(520704443)), TimeSpan.Parse(Me.TaskDurationPicker.Text).ToString(StringResolver.GetString(520704666)))
-        selectedProject = currentTaskType
+        newTask = New TimeEntry(UsernameBox.Text, DescriptionBox.Text, project, Me.TaskDatePicker.Value.ToString(StringResolver.GetString(520704443)), TimeSpan.Parse(Me.TaskDurationPicker.Text).ToString(StringResolver.GetString(520704666)))
+        selectedProject = project
         selectedProject.SetOwner(newTask)
 
         ' Store the username in the settings.

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class AddTaskForm2
+Partial Class AddPastEntryForm
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -173,7 +173,7 @@ Partial Class AddTaskForm2
         Me.CancelActionButton.Text = "Cancel"
         Me.CancelActionButton.UseVisualStyleBackColor = True
         '
-        'AddTaskForm2
+        'AddPastEntryForm
         '
         Me.AcceptButton = Me.AddButton
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
