@@ -36,8 +36,8 @@ Friend NotInheritable Class IconCatalog
 #Region "Constructors"
 
     ''' <summary>
-    ''' Getter numbers do not follow resource numbers: GetIcon01 returns ResourceBitmap08 and
-    ''' GetIcon09 returns ResourceBitmap01. Check this mapping before moving an icon.
+    ''' Images do not follow resource numbers: GetCluster0Icon returns ResourceBitmap08 and
+    ''' GetNewIcon returns ResourceBitmap01. Check this mapping before moving an icon.
     ''' </summary>
     Friend Sub New()
         cluster0 = ImageResources.ResourceBitmap08()
@@ -59,57 +59,57 @@ Friend NotInheritable Class IconCatalog
 
 
     ''' <summary>
-    ''' GetIcon01 to GetIcon04 return the cluster images, and GetIcon05 onward return the toolbar
+    ''' The four cluster images come first, and GetAddIcon onward return the toolbar
     ''' action images.
     ''' </summary>
-    Friend Function GetIcon01() As Image
+    Friend Function GetCluster0Icon() As Image
         Return cluster0
     End Function
 
-    Friend Function GetIcon02() As Image
+    Friend Function GetCluster1Icon() As Image
         Return cluster1
     End Function
 
-    Friend Function GetIcon03() As Image
+    Friend Function GetCluster2Icon() As Image
         Return cluster2
     End Function
 
-    Friend Function GetIcon04() As Image
+    Friend Function GetClusterKIcon() As Image
         Return clusterK
     End Function
-    Friend Function GetIcon05() As Image
+    Friend Function GetAddIcon() As Image
         Return Add
     End Function
 
-    Friend Function GetIcon06() As Image
+    Friend Function GetChangeIcon() As Image
         Return Change
     End Function
 
-    Friend Function GetIcon07() As Image
+    Friend Function GetRemoveIcon() As Image
         Return Remove
     End Function
 
-    Friend Function GetIcon08() As Image
+    Friend Function GetAllocationIcon() As Image
         Return Allocation
     End Function
 
-    Friend Function GetIcon09() As Image
+    Friend Function GetNewIcon() As Image
         Return [New]
     End Function
 
-    Friend Function GetIcon10() As Image
+    Friend Function GetOpenIcon() As Image
         Return Open
     End Function
 
-    Friend Function GetIcon11() As Image
+    Friend Function GetSaveIcon() As Image
         Return Save
     End Function
 
-    Friend Function GetIcon12() As Image
+    Friend Function GetDeleteIcon() As Image
         Return [Delete]
     End Function
 
-    Friend Function GetIcon13() As Image
+    Friend Function GetExportIcon() As Image
         Return Export
     End Function
 
