@@ -22,7 +22,7 @@ Friend NotInheritable Class AddProjectForm
         End If
     End Sub
 
-    Private Function CreateNewTask(projectName As String, description As String) As Project
+    Private Function CreateNewProject(projectName As String, description As String) As Project
         Return New Project(projectName, description, _store)
     End Function
 
@@ -34,7 +34,7 @@ Friend NotInheritable Class AddProjectForm
     End Function
 
     Private Sub AddButton_Click(sender As Object, e As EventArgs) Handles AddButton.Click
-        _createdProject = CreateNewTask(ProjectNameBox.Text, DescriptionBox.Text)
+        _createdProject = CreateNewProject(ProjectNameBox.Text, DescriptionBox.Text)
         ' The project is saved before the dialog returns OK, so the caller receives an already
         ' stored project.
         _createdProject.Save()

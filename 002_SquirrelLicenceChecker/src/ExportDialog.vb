@@ -41,7 +41,7 @@ Friend NotInheritable Class ExportDialog
             Case ".csv"
                 filter = New PeriodLabel(ExportFormat.Csv)
                 dataWorker.writeToFile(filter, filePath)
-            Case ".xslx"
+            Case ".xlsx"
                 filter = New PeriodLabel(ExportFormat.Xlsx)
                 dataWorker.writeToFile(filter, filePath)
         End Select
@@ -49,7 +49,7 @@ Friend NotInheritable Class ExportDialog
 
     Private Sub ButtonExport_Click(sender As Object, e As EventArgs) Handles ButtonExport.Click
         Dim filePicker As New SaveFileDialog
-        filePicker.Filter = "Excel (*.xls)|*.xls|CSV(*.csv)|*.csv|XML (*.xslx)|*.xslx"
+        filePicker.Filter = "Excel (*.xls)|*.xls|CSV(*.csv)|*.csv|XML (*.xlsx)|*.xlsx"
         If filePicker.ShowDialog = Windows.Forms.DialogResult.OK Then
             Export(filePicker.FileName)
         End If
