@@ -2,22 +2,22 @@
 ''' This class represents the form that lists the projects of the registry and shows the information of the selected project.
 ''' </summary>
 Friend Class ProjectInfoForm
-    Private fRM As ProjectRegistry
+    Private registry As ProjectRegistry
 
     ''' <summary>
     ''' Constructor
     ''' </summary>
-    ''' <param name="fRM">The project registry whose projects are listed</param>
-    Friend Sub New(ByVal fRM As ProjectRegistry)
+    ''' <param name="registry">The project registry whose projects are listed</param>
+    Friend Sub New(ByVal registry As ProjectRegistry)
         ' This call is required by the designer.
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
         Me.Font = System.Drawing.SystemFonts.MessageBoxFont
 
-        Me.fRM = fRM
+        Me.registry = registry
 
-        For Each entry As KeyValuePair(Of String, Project) In fRM.GetProjects()
+        For Each entry As KeyValuePair(Of String, Project) In registry.GetProjects()
             ' Only names are listed, so a selection later finds its project by name, not by
             ' registry key.
             ComboBoxProjects.Items.Add(entry.Value.GetName())
@@ -35,7 +35,7 @@ Friend Class ProjectInfoForm
             Label3.Enabled = False
             TextBoxProjectInfo.Enabled = False
             ' With an empty registry, the title gets a note instead of a selection.
-            Me.Text &= My.Resources.UI_NO_PROJECTS_WITHIN_THIS_CALC
+            Me.Text &= My.Resources.UI_NO_PROJECTS
         End If
     End Sub
 
@@ -46,24 +46,24 @@ Friend Class ProjectInfoForm
         ' Cleared first because the lines below append with &=.
         TextBoxProjectInfo.Text = String.Empty
 
-        Dim toTmp As Project = fRM.FindProject(ComboBoxProjects.Text)
+        Dim project As Project = registry.FindProject(ComboBoxProjects.Text)
 
-        If Not toTmp Is Nothing Then
-            Dim projectIdentifier As String = toTmp.GetName() & My.Resources.FOO_CRLF
-            Dim unit As String = toTmp.GetDescription() & My.Resources.FOO_CRLF
-            Dim responsible As String = toTmp.GetCreatedAt() & My.Resources.FOO_CRLF
-            Dim tcs As TimeEntry = toTmp.GetOwner()
+        If Not project Is Nothing Then
+            Dim projectIdentifier As String = project.GetName() & My.Resources.UI_NEWLINE
+            Dim description As String = project.GetDescription() & My.Resources.UI_NEWLINE
+            Dim created As String = project.GetCreatedAt() & My.Resources.UI_NEWLINE
+            Dim entry As TimeEntry = project.GetOwner()
 
             TextBoxProjectInfo.Text &= My.Resources.UI_PROJECT_NAME & projectIdentifier
-            TextBoxProjectInfo.Text &= My.Resources.UI_UO & unit
-            TextBoxProjectInfo.Text &= My.Resources.UI_RESPONSIBLE & responsible
-            TextBoxProjectInfo.Text &= My.Resources.FOO_CRLF
+            TextBoxProjectInfo.Text &= My.Resources.UI_DESCRIPTION & description
+            TextBoxProjectInfo.Text &= My.Resources.UI_CREATED & created
+            TextBoxProjectInfo.Text &= My.Resources.UI_NEWLINE
 
             ' The start date and task are shown only when the project has an owner.
-            If Not tcs Is Nothing Then
-                TextBoxProjectInfo.Text &= My.Resources.UI_PROJEKTNUMMER_TCS
-                TextBoxProjectInfo.Text &= My.Resources.UI_PROJEKTART & tcs.GetStartDate() & My.Resources.FOO_CRLF
-                TextBoxProjectInfo.Text &= My.Resources.UI_PROJEKTBEZEICHNUNG_TCS & tcs.GetTask() & My.Resources.FOO_CRLF
+            If Not entry Is Nothing Then
+                TextBoxProjectInfo.Text &= My.Resources.UI_CURRENT_TASK
+                TextBoxProjectInfo.Text &= My.Resources.UI_STARTED & entry.GetStartDate() & My.Resources.UI_NEWLINE
+                TextBoxProjectInfo.Text &= My.Resources.UI_TASK_DESCRIPTION & entry.GetTask() & My.Resources.UI_NEWLINE
             End If
 
         End If

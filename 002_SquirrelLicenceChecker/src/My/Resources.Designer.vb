@@ -35,63 +35,63 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized string similar to Description: .
         '''</summary>
-        Friend ReadOnly Property UI_UO() As String
+        Friend ReadOnly Property UI_DESCRIPTION() As String
             Get
-                Return ResourceManager.GetString("UI_UO")
+                Return ResourceManager.GetString("UI_DESCRIPTION")
             End Get
         End Property
 
         '''<summary>
         '''  Looks up a localized string similar to Created: .
         '''</summary>
-        Friend ReadOnly Property UI_RESPONSIBLE() As String
+        Friend ReadOnly Property UI_CREATED() As String
             Get
-                Return ResourceManager.GetString("UI_RESPONSIBLE")
+                Return ResourceManager.GetString("UI_CREATED")
             End Get
         End Property
 
         '''<summary>
         '''  Looks up a localized string similar to a line break.
         '''</summary>
-        Friend ReadOnly Property FOO_CRLF() As String
+        Friend ReadOnly Property UI_NEWLINE() As String
             Get
-                Return ResourceManager.GetString("FOO_CRLF")
+                Return ResourceManager.GetString("UI_NEWLINE")
             End Get
         End Property
 
         '''<summary>
         '''  Looks up a localized string similar to Current Task: and a line break.
         '''</summary>
-        Friend ReadOnly Property UI_PROJEKTNUMMER_TCS() As String
+        Friend ReadOnly Property UI_CURRENT_TASK() As String
             Get
-                Return ResourceManager.GetString("UI_PROJEKTNUMMER_TCS")
+                Return ResourceManager.GetString("UI_CURRENT_TASK")
             End Get
         End Property
 
         '''<summary>
         '''  Looks up a localized string similar to     Started: .
         '''</summary>
-        Friend ReadOnly Property UI_PROJEKTART() As String
+        Friend ReadOnly Property UI_STARTED() As String
             Get
-                Return ResourceManager.GetString("UI_PROJEKTART")
+                Return ResourceManager.GetString("UI_STARTED")
             End Get
         End Property
 
         '''<summary>
         '''  Looks up a localized string similar to     Description: .
         '''</summary>
-        Friend ReadOnly Property UI_PROJEKTBEZEICHNUNG_TCS() As String
+        Friend ReadOnly Property UI_TASK_DESCRIPTION() As String
             Get
-                Return ResourceManager.GetString("UI_PROJEKTBEZEICHNUNG_TCS")
+                Return ResourceManager.GetString("UI_TASK_DESCRIPTION")
             End Get
         End Property
 
         '''<summary>
         '''  Looks up a localized string similar to  - There are no available projects.
         '''</summary>
-        Friend ReadOnly Property UI_NO_PROJECTS_WITHIN_THIS_CALC() As String
+        Friend ReadOnly Property UI_NO_PROJECTS() As String
             Get
-                Return ResourceManager.GetString("UI_NO_PROJECTS_WITHIN_THIS_CALC")
+                Return ResourceManager.GetString("UI_NO_PROJECTS")
             End Get
         End Property
     End Module
