@@ -6,13 +6,13 @@ Imports System.Windows.Forms.DataVisualization.Charting
 ''' </summary>
 Friend NotInheritable Class ChartListSync
     Implements IDisposable
-#Region "Feilds"
-    Private lvSort As ListViewController
+#Region "Fields"
+    Private lvController As ListViewController
 
-    Private cmbCluster As ComboBox
-    Private lvCluster As ListView
-    Private chrCluster As System.Windows.Forms.DataVisualization.Charting.Chart
-    Private fxTitle As String
+    Private cmbProjects As ComboBox
+    Private lvEntries As ListView
+    Private chrEntries As System.Windows.Forms.DataVisualization.Charting.Chart
+    Private summary As String
     Private disposedValue As Boolean ' To detect redundant calls
 #End Region
 
@@ -25,12 +25,12 @@ Friend NotInheritable Class ChartListSync
     ''' <param name="cmb">The combobox whose text selects the items to keep.</param>
     ''' <param name="chr">The chart to draw on.</param>
     Friend Sub New(ByVal lv As ListView, ByVal cmb As ComboBox, ByVal chr As System.Windows.Forms.DataVisualization.Charting.Chart)
-        ' The controller and lvCluster wrap the same ListView, so the rows ShowReport adds are the
+        ' The controller and lvEntries wrap the same ListView, so the rows ShowReport adds are the
         ' rows the filter trims.
-        lvSort = New ListViewController(lv)
-        lvCluster = lv
-        cmbCluster = cmb
-        chrCluster = chr
+        lvController = New ListViewController(lv)
+        lvEntries = lv
+        cmbProjects = cmb
+        chrEntries = chr
     End Sub
 
 
@@ -42,15 +42,15 @@ Friend NotInheritable Class ChartListSync
     Private Sub Refresh(ByVal context As ChartContext)
         ' The presenter draws the context on the chart and gives the total for the title, which is
         ' rebuilt on every call.
-        Dim fx As ChartPresenter = New ChartPresenter(context, chrCluster, ChartKind.Productivity_KnowHow)
-        fxTitle = StringResolver.GetString(520700786) & fx.GetTotalHrs()
+        Dim presenter As ChartPresenter = New ChartPresenter(context, chrEntries, ChartKind.Productivity_KnowHow)
+        summary = StringResolver.GetString(520700786) & presenter.GetTotalHrs()
     End Sub
 
     ''' <summary>
     ''' Returns Nothing until Refresh has run at least once.
     ''' </summary>
     Friend Function GetSummary() As String
-        Return fxTitle
+        Return summary
     End Function
 
     ''' <summary>
@@ -58,13 +58,13 @@ Friend NotInheritable Class ChartListSync
     ''' </summary>
     ''' <param name="report">Report containing the items to list.</param>
     Private Sub Refresh(ByVal report As Report)
-        lvSort.ShowReport(report)
+        lvController.ShowReport(report)
         Dim lvi As ListViewItem
-        For Each lvi In lvCluster.Items.Cast(Of ListViewItem)().ToList()
+        For Each lvi In lvEntries.Items.Cast(Of ListViewItem)().ToList()
             ' Each row needs at least three columns; only rows whose third column exactly matches
             ' the combobox text stay.
-            If lvi.SubItems(2).Text <> cmbCluster.Text Then
-                lvCluster.Items.RemoveAt(lvi.Index)
+            If lvi.SubItems(2).Text <> cmbProjects.Text Then
+                lvEntries.Items.RemoveAt(lvi.Index)
             End If
         Next
     End Sub
