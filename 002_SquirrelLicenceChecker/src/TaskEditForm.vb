@@ -5,20 +5,20 @@ Friend Class TaskEditForm
     Private mydate As String
     Private projectName As String
 
-    Friend Sub New(ByVal ti As TimeEntry, t As ProjectRegistry)
+    Friend Sub New(ByVal entry As TimeEntry, registry As ProjectRegistry)
         InitializeComponent()
         ' Replaces the designer font with the system message-box font after the controls exist.
         Me.Font = System.Drawing.SystemFonts.MessageBoxFont
         ' Projects are added before Text is set so the client name can select a matching list
         ' entry.
-        For Each s As KeyValuePair(Of String, Project) In t.GetProjects()
-            Me.ComboBoxProjects.Items.Add(s.Key)
+        For Each pair As KeyValuePair(Of String, Project) In registry.GetProjects()
+            Me.ComboBoxProjects.Items.Add(pair.Key)
         Next
-        Me.ComboBoxProjects.Text = ti.GetClient().GetName()
-        Me.TextBoxUsername.Text = ti.GetUser()
-        Me.TextBoxDescription.Text = ti.GetTask()
-        Me.TaskDuration.Value = Date.Parse(ti.GetDurationText())
-        Me.TaskDateControl.Value = Date.Parse(ti.GetStartDate())
+        Me.ComboBoxProjects.Text = entry.GetClient().GetName()
+        Me.TextBoxUsername.Text = entry.GetUser()
+        Me.TextBoxDescription.Text = entry.GetTask()
+        Me.TaskDuration.Value = Date.Parse(entry.GetDurationText())
+        Me.TaskDateControl.Value = Date.Parse(entry.GetStartDate())
     End Sub
 
 

@@ -5,8 +5,8 @@ Imports System.Windows.Forms.DataVisualization
 ''' </summary>
 Friend Class TimesheetPickerForm
 
-    Private mController As ProjectStore
-    Private mdoc As ProjectNames
+    Private mStore As ProjectStore
+    Private mNames As ProjectNames
     Private mnewTimeSheet As Report
     Private mlstFiles As List(Of Report)
     Private mview As MainForm
@@ -28,11 +28,11 @@ Friend Class TimesheetPickerForm
         ' Add any initialization after the InitializeComponent() call.
 
         mview = pview
-        mController = pnames.GetSource()
+        mStore = pnames.GetSource()
         mlstFiles = New List(Of Report)
-        mdoc = pnames
+        mNames = pnames
 
-        ' Runs last because it reads mdoc, mController and mview.
+        ' Runs last because it reads mNames, mStore and mview.
         CreateUIContent()
 
     End Sub
@@ -45,14 +45,14 @@ Friend Class TimesheetPickerForm
 
         mlstFiles.Clear()
 
-        Dim lstnames As List(Of String) = mdoc.GetNames()
+        Dim lstnames As List(Of String) = mNames.GetNames()
 
         Dim timesheetcandidate As Report
         For Each name As String In lstnames
             Me.ComboBoxTimesheets.Items.Add(name)
             ' Every name is opened here once, so mlstFiles holds one report per name in combo box
             ' order.
-            timesheetcandidate = Me.mController.OpenTimeSheetFromFile(name, mview)
+            timesheetcandidate = Me.mStore.OpenTimeSheetFromFile(name, mview)
             mlstFiles.Add(timesheetcandidate)
         Next
 
@@ -96,22 +96,22 @@ Friend Class TimesheetPickerForm
     Handles ComboBoxTimesheets.SelectedIndexChanged
 
         'First, open the selected timesheet
-        mnewTimeSheet = Me.mController.OpenTimeSheetFromFile(ComboBoxTimesheets.Text, mview)
+        mnewTimeSheet = Me.mStore.OpenTimeSheetFromFile(ComboBoxTimesheets.Text, mview)
 
         'Create a chart for it
-        Dim newdtRows As New ChartContext
+        Dim context As New ChartContext
 
         For i As Integer = 0 To mnewTimeSheet.GetEntries().Count - 1
-            Dim v_step As Project = CType(mnewTimeSheet.GetEntries()(i), Project)
-            Dim alldata As New TimeEntry(v_step.GetOwner().GetUser(), v_step.GetOwner().GetTask(), v_step, v_step.GetOwner().GetStartDate(), v_step.GetOwner().GetDurationText())
+            Dim entry As Project = CType(mnewTimeSheet.GetEntries()(i), Project)
+            Dim task As New TimeEntry(entry.GetOwner().GetUser(), entry.GetOwner().GetTask(), entry, entry.GetOwner().GetStartDate(), entry.GetOwner().GetDurationText())
             ' The owner is replaced before Clone so the merged copy is taken after the change.
-            v_step.SetOwner(alldata)
+            entry.SetOwner(task)
 
-            newdtRows.Add(CType(v_step.Clone(), Project))
+            context.Add(CType(entry.Clone(), Project))
         Next
-        Dim chartmanager As New ChartPresenter(newdtRows, ChartTimeSpent, ChartKind.Productivity_Hours)
+        Dim presenter As New ChartPresenter(context, ChartTimeSpent, ChartKind.Productivity_Hours)
 
-        Me.LabelTotal.Text = "Total:" & chartmanager.GetTotalHrs()
+        Me.LabelTotal.Text = "Total:" & presenter.GetTotalHrs()
         ' With no current report, the button keeps its previous state.
         If Not mview.CurrentReport Is Nothing Then
             ' Delete is disabled for the timesheet whose name equals the current report's date.
@@ -133,7 +133,7 @@ Friend Class TimesheetPickerForm
         ' The designer gives this button DialogResult Cancel, so the click also closes the dialog
         ' after this handler.
         Dim filetodelete As String = ComboBoxTimesheets.Text
-        mController.DeleteTimeSheetFromFile(filetodelete)
+        mStore.DeleteTimeSheetFromFile(filetodelete)
         CreateUIContent()
 
     End Sub
