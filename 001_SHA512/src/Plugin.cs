@@ -36,7 +36,6 @@ namespace SHA512
                     // becomes a 128-character string.
                     sb.Append(generatedHash[i].ToString("x2"));
                 }
-                stream.Close();
 
                 return sb.ToString();
             }
