@@ -1,20 +1,20 @@
 Friend Class AddEntryForm
     Dim Tasks As Dictionary(Of String, TaskDetails)
-    Dim Account As AppSettings2
+    Dim Settings As AppSettings2
 
-    Friend Sub New(ByVal projectName As String, ByVal aTasks As ProjectStore, ByVal acct As AppSettings2)
+    Friend Sub New(ByVal projectName As String, ByVal aStore As ProjectStore, ByVal aSettings As AppSettings2)
         ' This call is required by the designer.
         InitializeComponent()
         ' Replaces the designer font with the system message box font for this dialog.
         Me.Font = System.Drawing.SystemFonts.MessageBoxFont()
         ' Add any initialization after the InitializeComponent() call.
-        Me.Account = acct
-        Me.UsernameBox.Text = Account.GetNote()
+        Me.Settings = aSettings
+        Me.UsernameBox.Text = Settings.GetNote()
         Me.Text = Me.Text & ":" & projectName
         ' Must run before the first item is selected below, because that selection fills both
         ' boxes and can enable Add again.
         Me.AddButton.Enabled = False
-        Tasks = aTasks.getPredefinedTasks()
+        Tasks = aStore.getPredefinedTasks()
         For Each pair As KeyValuePair(Of String, TaskDetails) In Tasks
             Me.TemplateComboBox.Items.Add(pair.Key)
         Next
@@ -52,7 +52,7 @@ Friend Class AddEntryForm
 
     Private Sub AddButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddButton.Click
         ' The username is saved only when Add is pressed; Cancel keeps the stored note.
-        Account.SetNote(Me.UsernameBox.Text)
+        Settings.SetNote(Me.UsernameBox.Text)
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 

@@ -1,15 +1,15 @@
 Friend Class ProjectExportForm
     Dim Projects As ChartContext
-    Friend Sub New(ByVal projectsM As ChartContext)
+    Friend Sub New(ByVal projects As ChartContext)
         ' This call is required by the designer.
         InitializeComponent()
         Me.Font = System.Drawing.SystemFonts.MessageBoxFont()
 
         ' Add any initialization after the InitializeComponent() call.
-        Me.Projects = projectsM
+        Me.Projects = projects
         Me.ProjectComboBox.Items.Clear()
         Dim project As Project
-        For Each project In projectsM.AvailableProjects
+        For Each project In projects.AvailableProjects
             ' Projects with the same name appear once, and the export picks projects by the
             ' selected name.
             If Not (Me.ProjectComboBox.Items.Contains(project.GetName())) Then
@@ -18,28 +18,25 @@ Friend Class ProjectExportForm
         Next
         If Me.ProjectComboBox.Items.Count > 0 Then
             Me.ProjectComboBox.Text = Me.ProjectComboBox.Items.Item(0).ToString
-            ' Export stays disabled when there are no projects, so exporterMethod always has a
+            ' Export stays disabled when there are no projects, so Export always has a
             ' selected name.
             Me.ExportButton.Enabled = True
         Else
             Me.ExportButton.Enabled = False
         End If
     End Sub
-    Private Sub exporterMethod(ByVal filePath As String)
+    Private Sub Export(ByVal filePath As String)
         Dim projectExtractor As New ItemFilter(Me.Projects, Me.ProjectComboBox.Text)
         Dim extension As String = System.IO.Path.GetExtension(filePath)
         ' The comparison ignores case, so ".XLSX" writes an .xlsx file; any other extension writes
         ' no file.
         Select Case extension.ToLowerInvariant()
             Case ".xlsx"
-                Dim exporterDocXls As New PeriodLabel(ExportFormat.Xlsx)
-                projectExtractor.writeToFile(exporterDocXls, filePath)
+                projectExtractor.writeToFile(New PeriodLabel(ExportFormat.Xlsx), filePath)
             Case ".xls"
-                Dim exporterDocOld As New PeriodLabel(ExportFormat.Xls)
-                projectExtractor.writeToFile(exporterDocOld, filePath)
+                projectExtractor.writeToFile(New PeriodLabel(ExportFormat.Xls), filePath)
             Case ".csv"
-                Dim exporterCSV As New PeriodLabel(ExportFormat.Csv)
-                projectExtractor.writeToFile(exporterCSV, filePath)
+                projectExtractor.writeToFile(New PeriodLabel(ExportFormat.Csv), filePath)
         End Select
     End Sub
 
@@ -47,7 +44,7 @@ Friend Class ProjectExportForm
         Dim saveFile As New SaveFileDialog()
         saveFile.Filter = "xlsx files (*.xlsx)|*.xlsx|xls files (*.xls)|*.xls|csv files (*.csv) |*.csv"
         If (saveFile.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
-            exporterMethod(saveFile.FileName)
+            Export(saveFile.FileName)
         End If
         saveFile.Dispose()
         ' The dialog closes after one attempt, whether it was saved or cancelled.
